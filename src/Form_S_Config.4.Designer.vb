@@ -1,0 +1,51 @@
+Partial Class Form_S_Config
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tsb_Datalogger_Start As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb_Datalogger_Stop As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb_zero As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb_měření_save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents uc_D_výstup As S_Config.uc_D_výstup
+    Friend WithEvents uc_Odezva As S_Config.uc_Odezva
+    Friend WithEvents tsb_Tlačítko As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_Tlačítko As System.Windows.Forms.Panel
+    Friend WithEvents uc_Tlačítko As S_Config.uc_Tlačítko
+    Friend WithEvents tsmi_com As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cms_Nastavení As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmi_nastaveni As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_Korekce_citlivosti As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmi_Nadpis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabPage_Filtr As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Přechodová_charakteristika As System.Windows.Forms.TabPage
+    Friend WithEvents ImageList_Filtr As System.Windows.Forms.ImageList
+    Friend WithEvents TabControl_Filtr As System.Windows.Forms.TabControl
+    Friend WithEvents tssl_Info As S_Config.StatusLabel_X2
+    Friend WithEvents Timer_Startup As System.Windows.Forms.Timer
+    Friend WithEvents Panel_Uvod As System.Windows.Forms.Panel
+    Friend WithEvents Panel_Korekce_citlivosti As System.Windows.Forms.Panel
+    Friend WithEvents uc_Korekce_citlivosti As S_Config.uc_Korekce_citlivosti
+    Friend WithEvents Panel_Nulovací_ofset As System.Windows.Forms.Panel
+    Friend WithEvents tsb_Nulovací_hodnota As System.Windows.Forms.ToolStripButton
+    Friend WithEvents uc_Nulovací_ofset As S_Config.uc_Nulovací_ofset
+    Friend WithEvents Panel_HW_osazení As System.Windows.Forms.Panel
+    Friend WithEvents uc_Osazení_snímače As S_Config.uc_Osazení_snímače
+    Friend WithEvents tsb_Osazení As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb_Limity_rozsahu As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb_Typové_označení As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_Limity As System.Windows.Forms.Panel
+    Friend WithEvents Panel_Typ As System.Windows.Forms.Panel
+    Friend WithEvents uc_Typ As S_Config.uc_Typ
+    Friend WithEvents uc_Limity As S_Config.uc_Limity
+    Friend WithEvents l_ikona As System.Windows.Forms.Label
+    Friend WithEvents tsb_bin As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabPage_Bin As System.Windows.Forms.TabPage
+    Friend WithEvents l_Bin2 As System.Windows.Forms.Label
+    Friend WithEvents tssb_E_ab As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents cms_A_výstup As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmi_E_analog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_E_bin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents B_výstup_LED As S_Config.uc_B_výstup
+    Friend WithEvents B_výstup_TOC As S_Config.uc_B_výstup
+    Friend WithEvents B_výstup_Relé As S_Config.uc_B_výstup
+End Class
