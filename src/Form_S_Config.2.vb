@@ -131,7 +131,7 @@ Partial Public Class Form_S_Config
         End If
 
         If DeviceCount < 1 Then
-            Label_stav_přípravku.Text = My.Resources.str_QuareLin_missing
+            Label_stav_přípravku.Text = My.Resources.str_CressProg_missing
             Exit Sub
         End If
 
@@ -218,11 +218,11 @@ Partial Public Class Form_S_Config
 
             Select Case FT_Description
                 Case "QuareLin"
-                    Label_stav_přípravku.Text = My.Resources.str_QuareLin_ok
+                    Label_stav_přípravku.Text = My.Resources.str_CressProg_ok
                 Case "Evnoren Pressure Sensor"
                     Label_stav_přípravku.Text = My.Resources.str_Smart_ok
                 Case Else
-                    Label_stav_přípravku.Text = My.Resources.str_QuareLin_missing
+                    Label_stav_přípravku.Text = My.Resources.str_CressProg_missing
             End Select
 
             'open and initialise

@@ -39,7 +39,7 @@ Partial Public Class Form_S_Config
                         ' +Rozsah/2. For example, Tlak 2.5 and Rozsah 10 give -50 + 100 = 50.
                         aPoint(300).Y = CInt(Math.Min(100, Math.Max(-100, Math.Round(-Tlak * 200 / Rozsah))) + 100)
                     End Try
-                Case Typ.Snímač_rozdílového_tlaku
+                Case Typ.Zobrazovač
                     aPoint(300).Y = CInt(Math.Min(100, Math.Max(-100, Math.Round(-Tlak * 200 / Rozsah))) + 100)
             End Select
             ' Both picture boxes are repainted so they pick up the shifted points.
@@ -360,11 +360,11 @@ Partial Public Class Form_S_Config
         If Not Busy_Flag Then
             Panel_Hide()
             ' The analog button opens the output panel for Snímač and the input panel for the
-            ' differential model. The load then runs Konfig_Load_3 or Konfig_Load_8 respectively.
+            ' display unit (Zobrazovač). The load then runs Konfig_Load_3 or Konfig_Load_8 respectively.
             Select Case Model
                 Case Typ.Snímač
                     Panel_Analogový_výstup.Show()
-                Case Typ.Snímač_rozdílového_tlaku
+                Case Typ.Zobrazovač
                     Panel_Analogový_vstup.Show()
             End Select
             tsb_Konfig_Load.PerformClick()

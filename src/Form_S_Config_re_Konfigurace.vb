@@ -538,6 +538,13 @@ Partial Public Class Form_S_Config
         Zobrazovač = 1
     End Enum
 
+    ''' <summary>Indexy do pole Nastaveni.</summary>
+    Private Enum BoolTag As Integer
+        Bin = 0
+        PID = 1
+        Z_kalib = 2
+    End Enum
+
     Public Enum Typ_Komunikace As Integer
         NIC = 0
         COM = 1

@@ -6,6 +6,10 @@
     ''' </summary>
     Dim Konfigurace As String = "FFFFFFFF00"
 
+    ' Indexy do Form_S_Config.Osazeni (bity R66): cb_3 = tlačítka, cb_4 = zdroj v uc_Osazení_snímače.
+    Private Const Profil_Tlačítko As Integer = 29
+    Private Const Profil_Zdroj As Integer = 28
+
     Public Event Zmena()
 
     Public Property Nastavení As String
