@@ -1,0 +1,15 @@
+Public Class StartTests
+
+    <Fact>
+    Sub Main_form_opens_and_the_startup_timer_ends_on_the_intro_panel()
+        Dim f = Ui.Hlavní
+        Assert.Equal("S Config - 3.27", f.Text)
+        Assert.True(f.ts_Tlačítková_lišta.Visible)
+        Assert.Equal(Global.S_Config.My.Resources.str_lib_ok, f.Label_stav_knihovny.Text)
+        Assert.True(Ui.Počkej(Function() Not f.Timer_Startup.Enabled, 6000))
+        Assert.True(f.Panel_Uvod.Visible)
+        Assert.False(f.Panel_USB_Port.Visible)
+        Assert.Equal(Form_S_Config.Typ_Komunikace.NIC, f.Připojení)
+    End Sub
+
+End Class
