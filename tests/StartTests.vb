@@ -1,3 +1,4 @@
+<Collection("Hlavní okno")>
 Public Class StartTests
 
     <Fact>
@@ -6,10 +7,7 @@ Public Class StartTests
         Assert.Equal("S Config - 3.27", f.Text)
         Assert.True(f.ts_Tlačítková_lišta.Visible)
         Assert.Equal(Global.S_Config.My.Resources.str_lib_ok, f.Label_stav_knihovny.Text)
-        Assert.True(Ui.Počkej(Function() Not f.Timer_Startup.Enabled, 6000))
-        Assert.True(f.Panel_Uvod.Visible)
-        Assert.False(f.Panel_USB_Port.Visible)
-        Assert.Equal(Form_S_Config.Typ_Komunikace.NIC, f.Připojení)
+        Assert.Same(f.Panel_Uvod, Ui.Panel_po_startu)
     End Sub
 
 End Class

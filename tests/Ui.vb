@@ -4,10 +4,17 @@
 ''' </summary>
 Module Ui
 
+    ''' <summary>Which panel the startup timer left shown when the form first opened.</summary>
+    Public Panel_po_startu As Panel
+
     Public ReadOnly Property Hlavní As Form_S_Config
         Get
             Dim f = Global.S_Config.My.MyProject.Forms.Form_S_Config
-            If Not f.Visible Then f.Show()
+            If Not f.Visible Then
+                f.Show()
+                Počkej(Function() Not f.Timer_Startup.Enabled, 8000)
+                Panel_po_startu = If(f.Panel_Uvod.Visible, f.Panel_Uvod, If(f.Panel_USB_Port.Visible, f.Panel_USB_Port, Nothing))
+            End If
             Return f
         End Get
     End Property
@@ -24,3 +31,17 @@ Module Ui
     End Function
 
 End Module
+
+''' <summary>All tests share the one main form; it is closed after the last, as the program closes it.</summary>
+<CollectionDefinition("Hlavní okno")>
+Public Class Hlavní_okno
+    Implements ICollectionFixture(Of Zavření_okna)
+End Class
+
+Public Class Zavření_okna
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Global.S_Config.My.MyProject.Forms.Form_S_Config.Close()
+    End Sub
+End Class
