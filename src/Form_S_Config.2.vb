@@ -135,8 +135,9 @@ Partial Public Class Form_S_Config
             Exit Sub
         End If
 
-        dgv_USB.RowCount = DeviceCount
+        ' Columns first: Mono adds no cells to rows that exist before the columns.
         dgv_USB.ColumnCount = 3
+        dgv_USB.RowCount = DeviceCount
 
         For i = 0 To (DeviceCount - 1)
 

@@ -1,15 +1,9 @@
 <Collection("Hlavní okno")>
 Public Class ComTests
 
-    Private Shared Sub Odpoj()
-        Dim f = Ui.Hlavní
-        f.uc_Připojení_COM.b_Disconnect.PerformClick()
-        f.SerialPort1.Close()
-    End Sub
-
     <Fact>
     Sub Port_button_finds_the_sensor_on_COM3_and_fills_the_status_strip()
-        Odpoj()
+        Ui.Odpoj()
         Dim f = Ui.Hlavní
         f.tsb_Nastavení_Portu.PerformClick()
         Assert.True(f.RadioButton3.Enabled)
@@ -27,7 +21,7 @@ Public Class ComTests
 
     <Fact>
     Sub A_port_that_does_not_answer_is_passed_over_and_Disconnect_clears_the_form()
-        Odpoj()
+        Ui.Odpoj()
         Dim f = Ui.Hlavní
         Using Echo = Process.Start("socat", "pty,link=COM2,raw,echo=0 EXEC:cat")
             Assert.True(Ui.Počkej(Function() IO.File.Exists("COM2")))

@@ -19,6 +19,19 @@ Module Ui
         End Get
     End Property
 
+    ''' <summary>Disconnects what is connected with the Disconnect button of its panel, as a user would.</summary>
+    Public Sub Odpoj()
+        Dim f = Hlavní
+        Select Case f.Připojení
+            Case Form_S_Config.Typ_Komunikace.COM
+                f.Panel_COM_Port.Show()
+                f.uc_Připojení_COM.b_Disconnect.PerformClick()
+            Case Form_S_Config.Typ_Komunikace.USB
+                f.Panel_USB_Port.Show()
+                f.uc_Připojení_USB.b_Disconnect.PerformClick()
+        End Select
+    End Sub
+
     ''' <summary>Runs the message loop until the condition holds or the time runs out.</summary>
     Public Function Počkej(ByVal Podmínka As Func(Of Boolean), Optional ByVal ms As Integer = 5000) As Boolean
         Dim Konec = DateTime.Now.AddMilliseconds(ms)
