@@ -9,7 +9,7 @@ dotnet build -nologo -v q -clp:ErrorsOnly stubs/Sensor/Sensor.vbproj
 sensor="mono $root/stubs/Sensor/bin/Debug/net48/Sensor.exe"
 gcc -shared -fPIC -o "$out/libptyshim.so" stubs/ptyshim.c -ldl
 cd "$out"
-rm -f COM3 USB0 FTD2XX.DLL '\FTD2XX.DLL'
+rm -f COM[0-9]* USB[0-9]* FTD2XX.DLL '\FTD2XX.DLL'
 pids=()
 trap 'kill "${pids[@]}" 2>/dev/null' EXIT
 trap exit INT TERM

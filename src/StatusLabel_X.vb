@@ -309,6 +309,8 @@ Public Class ToolStrip_nud
         ts_nud.TextAlign = HorizontalAlignment.Right
         ' Each arrow click or arrow key moves the value by 100, e.g. 300 becomes 400.
         ts_nud.Increment = 100
+        ' Mono sizes the hosted box to its preferred width (about 20 pixels), not the item's size.
+        ts_nud.MinimumSize = New System.Drawing.Size(60, 0)
     End Sub
 
     Public Property Value() As Integer

@@ -41,6 +41,7 @@ Public Class UsbTests
             Finally
                 Environment.SetEnvironmentVariable("FTD2XX_PORT", "none")
                 Echo.Kill()
+                IO.File.Delete("USB1")
             End Try
         End Using
     End Sub
