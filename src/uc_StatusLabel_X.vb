@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Ovládací prvky, které hostují položky StatusLabel_X0/X1/X2/Xc v liště stavu: ikonka a jeden,
-''' dva nebo tři texty nad sebou; uc_StatusLabel_Xc ukazuje stav připojení a průběh čtení.
+''' dva nebo tři texty ve dvou řádcích; uc_StatusLabel_Xc ukazuje stav připojení a průběh čtení.
 ''' </summary>
 Public Class uc_StatusLabel_X0
     Inherits UserControl
@@ -54,6 +54,11 @@ Public Class uc_StatusLabel_X0
         End Set
     End Property
 
+    ''' <summary>Položka lišty stavu přebírá šířku prvku.</summary>
+    Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
+        Return Size
+    End Function
+
     ''' <summary>Nastaví text a rozšíří prvek tak, aby se do něj vešel nejdelší text.</summary>
     Protected Sub Nastav_text(ByVal Index As Integer, ByVal Value As String)
         Texty(Index).Text = Value
@@ -95,8 +100,12 @@ End Class
 Public Class uc_StatusLabel_X2
     Inherits uc_StatusLabel_X0
 
+    ' Tři řádky by se do výšky lišty nevešly: Text_M a Text_L sdílejí druhý řádek.
+    Private M As String = ""
+    Private L As String = ""
+
     Sub New()
-        MyBase.New(3)
+        MyBase.New(2)
     End Sub
 
     Public Property Text_H() As String
@@ -110,19 +119,21 @@ Public Class uc_StatusLabel_X2
 
     Public Property Text_M() As String
         Get
-            Return Texty(1).Text
+            Return M
         End Get
         Set(ByVal Value As String)
-            Nastav_text(1, Value)
+            M = Value
+            Nastav_text(1, (M & "  " & L).Trim)
         End Set
     End Property
 
     Public Property Text_L() As String
         Get
-            Return Texty(2).Text
+            Return L
         End Get
         Set(ByVal Value As String)
-            Nastav_text(2, Value)
+            L = Value
+            Nastav_text(1, (M & "  " & L).Trim)
         End Set
     End Property
 End Class
