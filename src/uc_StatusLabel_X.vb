@@ -98,24 +98,11 @@ Public Class uc_StatusLabel_X1
 End Class
 
 Public Class uc_StatusLabel_X2
-    Inherits uc_StatusLabel_X0
+    Inherits uc_StatusLabel_X1
 
     ' Tři řádky by se do výšky lišty nevešly: Text_M a Text_L sdílejí druhý řádek.
     Private M As String = ""
     Private L As String = ""
-
-    Sub New()
-        MyBase.New(2)
-    End Sub
-
-    Public Property Text_H() As String
-        Get
-            Return Texty(0).Text
-        End Get
-        Set(ByVal Value As String)
-            Nastav_text(0, Value)
-        End Set
-    End Property
 
     Public Property Text_M() As String
         Get
@@ -127,7 +114,7 @@ Public Class uc_StatusLabel_X2
         End Set
     End Property
 
-    Public Property Text_L() As String
+    Public Shadows Property Text_L() As String
         Get
             Return L
         End Get
