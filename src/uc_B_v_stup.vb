@@ -224,10 +224,10 @@ Public Class uc_B_výstup
             Case 1
                 If Startovní_úroveň = True Then
                     Label_Init.ImageIndex = 1
-                    Startovní_úroveň = True
+                    Me.Startovní_úroveň = True
                 Else
                     Label_Init.ImageIndex = 0
-                    Startovní_úroveň = False
+                    Me.Startovní_úroveň = False
                 End If
                 If X1 >= 0 And X1 < 3 Then
                     Hrana(0) = X1
