@@ -216,7 +216,7 @@ Public Class uc_B_výstup
     End Function
     ''' <summary>
     ''' value selects the edge 1..4, and any other value does nothing. Only edge 1 also sets the
-    ''' start-level picture. An X1 outside 0..2 leaves that edge unchanged. Setting a field through
+    ''' start level and its picture. An X1 outside 0..2 leaves that edge unchanged. Setting a field through
     ''' Nud_Set may raise Zmena through ValueChanged.
     ''' </summary>
     Public Sub B_vystup(ByVal Startovní_úroveň As Boolean, ByVal X1 As Byte, ByVal X2 As Single, ByVal X3 As Single, ByVal value As Byte)
