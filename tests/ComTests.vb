@@ -32,6 +32,7 @@ Public Class ComTests
                 Assert.Equal(Form_S_Config.Typ_Komunikace.COM, f.Připojení)
             Finally
                 Echo.Kill()
+                IO.File.Delete("COM2")
             End Try
         End Using
         f.uc_Připojení_COM.b_Disconnect.PerformClick()
