@@ -397,7 +397,7 @@ Partial Public Class Form_S_Config
         Jednotka.Reset()
 
         Select Case Model
-            Case Typ.Zobrazovač
+            Case Typ.Snímač
                 tssl_Kalib.Ikonka = My.Resources.kalib
                 Data_Debug(">**R3E", replyData)
                 ' An all-"F" reply ends the read early, and labels already set keep their values.
@@ -448,7 +448,7 @@ Partial Public Class Form_S_Config
                         tssl_Kalib.Text_L = LanriZa.Zaokrouhlit(Jednotka.k * převod * LanriZa.CrNumStrHex2toNum(replyData))
                 End Select
 
-            Case Typ.Snímač
+            Case Typ.Zobrazovač
                 tssl_Kalib.Ikonka = My.Resources.s_input
                 ' R5C comes first here, so Text_H reads "R5C ÷ R5D".
                 Data_Debug(">**R5C", replyData)

@@ -206,9 +206,10 @@ Public Class LanriZa
     End Function
 
     ''' <summary>
-    ''' Rounds to three significant digits, e.g. 12345 gives "12300"; zero gives NaN.
+    ''' Rounds to three significant digits, e.g. 12345 gives "12300"; zero gives "0".
     ''' </summary>
     Public Shared Function Zaokrouhlit(ByVal X As Single) As String
+        If X = 0 Then Return "0"
         Dim E As Single = Log10(Abs(X))
         E = Floor(E)
         Dim M As Single = X / Pow(10, E)

@@ -13,8 +13,8 @@ Public Class ComTests
         Assert.Equal("S 9.05", f.tssl_Info.Text_L)
         Assert.Equal("24060123", f.tssl_Info.Text_M)
         Assert.Equal("PT 0-2500 Pa", f.tssl_Info.Text_H)
-        Assert.Equal("0 ÷ 2500", f.tssl_Kalib.Text_H)
-        Assert.Equal("Pa", f.tssl_Kalib.Text_L)
+        Assert.Equal("2500", f.tssl_Kalib.Text_H)
+        Assert.Equal("0", f.tssl_Kalib.Text_L)
         Assert.Equal("Pa", f.tssl_Jednotka.Text.Trim)
         Assert.Equal(Form_S_Config.Typ.Snímač, f.Model)
     End Sub

@@ -106,10 +106,12 @@ Public Class PanelTests2
             Assert.True(f.tsb_Konfig_Save.Enabled)
             f.tsb_Konfig_Save.PerformClick()
             Assert.Equal("00758312FFFFFFFF2020206B50612020", R(f, "3B", "3A", "3E", "3D"))
+            Assert.Equal("kPa", f.tssl_Jednotka.Text.Trim)
             f.tsb_Konfig_Load.PerformClick()
             Assert.Equal("kPa", f.uc_Jednotka.ComboBox1.Text)
         Finally
             W(f, "3B007F8000", "3A00000000", "3E20202050", "3D61202020")
+            f.uc_Připojení_COM.b_Jednotka_Click(f, EventArgs.Empty)
         End Try
     End Sub
 
