@@ -67,7 +67,7 @@ Partial Public Class Form_S_Config
         ' An unrecognised setting leaves Desetinný_oddělovač unchanged. "Auto" follows the current
         ' culture, giving "," under Czech settings.
         Select Case My.Settings.Decimal_point
-            Case "Auto"
+            Case "Auto", "" ' Mono saves an untouched string default as ""
                 tsmi_do_auto.Checked = True
                 Desetinný_oddělovač = NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
             Case "Tečka"

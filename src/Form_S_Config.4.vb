@@ -52,8 +52,8 @@ Partial Public Class Form_S_Config
                 Položka_záznamu += 1
                 ReDim Preserve Záznam_tlaku(Položka_záznamu)
                 ' The record format is "H:M:S,mmm D.M.YYYY; pressure". Only the milliseconds are
-                ' zero-padded, and the pressure keeps 3 decimals.
-                Záznam_tlaku(Položka_záznamu) = My.Computer.Clock.LocalTime.Hour.ToString & ":" & My.Computer.Clock.LocalTime.Minute.ToString & ":" & My.Computer.Clock.LocalTime.Second.ToString & "," & My.Computer.Clock.LocalTime.Millisecond.ToString("000") & " " & My.Computer.Clock.LocalTime.Day.ToString & "." & My.Computer.Clock.LocalTime.Month.ToString & "." & My.Computer.Clock.LocalTime.Year.ToString & "; " & Tlak.ToString("#0.000")
+                ' zero-padded, and the pressure keeps 3 decimals after a comma whatever the culture.
+                Záznam_tlaku(Položka_záznamu) = My.Computer.Clock.LocalTime.Hour.ToString & ":" & My.Computer.Clock.LocalTime.Minute.ToString & ":" & My.Computer.Clock.LocalTime.Second.ToString & "," & My.Computer.Clock.LocalTime.Millisecond.ToString("000") & " " & My.Computer.Clock.LocalTime.Day.ToString & "." & My.Computer.Clock.LocalTime.Month.ToString & "." & My.Computer.Clock.LocalTime.Year.ToString & "; " & Tlak.ToString("#0.000").Replace(".", ",")
             End If
         End If
     End Sub

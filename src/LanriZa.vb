@@ -154,14 +154,15 @@ Public Class LanriZa
                         Hex_Value = ""
                     Case Is = "01", "00"
                         ' Firmware S 1. to S 6. lists the values unscaled; newer firmware applies
-                        ' the selected unit's k and q as a linear scale.
+                        ' the selected unit's k and q as a linear scale. The decimal comma, whatever
+                        ' the culture, becomes the chosen separator on saving.
                         Select Case Form_S_Config.Firmware.Substring(0, 4)
                             Case Is = "S 1.", "S 2.", "S 3.", "S 4.", "S 5.", "S 6."
                                 Číslo = CrNumStrHex2toNum(Hex_Value)
-                                Hex_Value = Číslo.ToString("#0.000")
+                                Hex_Value = Číslo.ToString("#0.000").Replace(".", ",")
                             Case Else
                                 Číslo = CrNumStrHex2toNum(Hex_Value) * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q
-                                Hex_Value = Číslo.ToString("#0.000")
+                                Hex_Value = Číslo.ToString("#0.000").Replace(".", ",")
                         End Select
                     ' The end marker stops parsing without adding a line; unknown prefixes pass
                     ' through as raw hex.
