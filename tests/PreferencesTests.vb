@@ -3,7 +3,7 @@ Imports System.Reflection
 <Collection("Hlavní okno")>
 Public Class PreferencesTests
 
-    ''' <summary>A key pressed on the main form (KeyPreview hands it to the form's KeyDown first).</summary>
+    ' A key pressed on the main form, which sees keys first (KeyPreview).
     Shared Sub Klávesa(ByVal f As Form, ByVal k As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(k)})
     End Sub
@@ -36,7 +36,7 @@ Public Class PreferencesTests
         f.cms_Nastavení.Close()
     End Sub
 
-    ''' <summary>A new main form reads the saved settings as the program does at its next start.</summary>
+    ' A new main form reads the saved settings as the program does at its next start.
     <Theory>
     <InlineData(0, "Auto")>
     <InlineData(1, "Tečka")>
