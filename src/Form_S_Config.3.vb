@@ -525,9 +525,7 @@ Partial Public Class Form_S_Config
     Private Sub PictureBox2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox2.Paint
         e.Graphics.Clear(Color.LightBlue)
 
-        ' The sensor's range reads "0 ÷ 2500" and its unit "Pa", which are no numbers: they get the
-        ' ±100 scale (an exception while painting ends the program under Mono).
-        If IsNumeric(tssl_Kalib.Text_H) And IsNumeric(tssl_Kalib.Text_L) And Model = Typ.Snímač Then
+        If Not tssl_Kalib.Text_H = "" And Model = Typ.Snímač Then
             If Convert.ToSingle(tssl_Kalib.Text_H) + Convert.ToSingle(tssl_Kalib.Text_L) = 0 Then
                 e.Graphics.DrawString("   0", aFont, Brushes.Black, 5, 100)
             End If

@@ -30,6 +30,7 @@ Public Class MeasurementTests
     <Fact>
     Sub Measurement_polls_plots_zeroes_and_saves_the_run()
         Dim f = Připoj()
+        Dim R3F = Registr(f, "3F")
         f.tsb_Datalogger.PerformClick()
         Assert.True(f.Panel_Datalogger.Visible)
         f.ts_nud_Interval.Value = 300
@@ -43,23 +44,25 @@ Public Class MeasurementTests
         f.tsb_Datalogger_Stop.PerformClick()
         Assert.False(f.Timer2.Enabled)
         f.ts_nud_Interval.Value = 200
-        Assert.NotEqual("00000000", Registr(f, "3F"))
-        f.Data_Debug(">**W3F00000000", "")
+        Assert.NotEqual(R3F, Registr(f, "3F"))
+        f.Data_Debug(">**W3F" & R3F, "")
         Dim Řádky = Ulož(f.SaveFileDialog2)
         Assert.Equal("", Řádky.Last)
         Assert.InRange(Řádky.Length, 3, 1000)
     End Sub
 
-    ' With the range 0 ÷ 0 the sensor reads the offset R3A alone.
+    ' With the range 0 ÷ 0 and no zero offset the sensor reads R3A alone; the plot spans 0 ÷ 2500.
     <Theory>
-    <InlineData("0180A000", 1, "-2.500", 102)>
-    <InlineData("007FC000", 2, "1,500", 98)>
+    <InlineData("0180A000", 1, "-2.500", 200)>
+    <InlineData("00899C40", 2, "1250,000", 100)>
     <InlineData("008A9C40", 0, "2500{0}000", 0)>
     Sub Pressure_reply_is_plotted_and_saved_with_the_chosen_separator(ByVal R3A As String, ByVal Volba As Integer, ByVal Csv As String, ByVal Y As Integer)
         Dim f = Připoj()
         Dim Oddělovač = {Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator, ".", ","}(Volba)
         Call {f.tsmi_do_auto, f.tsmi_do_tečka, f.tsmi_do_čárka}(Volba).PerformClick()
+        Dim R3F = Registr(f, "3F")
         f.Data_Debug(">**W5D00000000", "")
+        f.Data_Debug(">**W3F00000000", "")
         f.Data_Debug(">**W3A" & R3A, "")
         Try
             f.Tlak = -1
@@ -70,6 +73,7 @@ Public Class MeasurementTests
         Finally
             f.Data_Debug(">**W5D008A9C40", "")
             f.Data_Debug(">**W3A00000000", "")
+            f.Data_Debug(">**W3F" & R3F, "")
         End Try
         Assert.Equal(Y, f.aPoint(300).Y)
         Dim Řádky = Ulož(f.SaveFileDialog2)
