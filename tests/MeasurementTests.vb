@@ -3,15 +3,6 @@ Imports System.Text.RegularExpressions
 <Collection("Hlavní okno")>
 Public Class MeasurementTests
 
-    Friend Shared Function Připoj() As Form_S_Config
-        Dim f = Ui.Hlavní
-        If f.Připojení <> Form_S_Config.Typ_Komunikace.COM Then
-            Ui.Odpoj()
-            f.tsb_Nastavení_Portu.PerformClick()
-        End If
-        Return f
-    End Function
-
     ' Confirms the save dialog as its Save button does, without showing it.
     Shared Function Ulož(ByVal d As SaveFileDialog) As String()
         d.FileName = IO.Path.GetTempFileName()
@@ -21,15 +12,9 @@ Public Class MeasurementTests
         Return Řádky
     End Function
 
-    Shared Function Registr(ByVal f As Form_S_Config, ByVal r As String) As String
-        Dim s As String = ""
-        f.Data_Debug(">**R" & r, s)
-        Return s
-    End Function
-
     <Fact>
     Sub Measurement_polls_plots_zeroes_and_saves_the_run()
-        Dim f = Připoj()
+        Dim f = Připojený()
         Dim R3F = Registr(f, "3F")
         f.tsb_Datalogger.PerformClick()
         Assert.True(f.Panel_Datalogger.Visible)
@@ -57,7 +42,7 @@ Public Class MeasurementTests
     <InlineData("00899C40", 2, "1250,000", 100)>
     <InlineData("008A9C40", 0, "2500{0}000", 0)>
     Sub Pressure_reply_is_plotted_and_saved_with_the_chosen_separator(ByVal R3A As String, ByVal Volba As Integer, ByVal Csv As String, ByVal Y As Integer)
-        Dim f = Připoj()
+        Dim f = Připojený()
         Dim Oddělovač = {Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator, ".", ","}(Volba)
         Call {f.tsmi_do_auto, f.tsmi_do_tečka, f.tsmi_do_čárka}(Volba).PerformClick()
         Dim R3F = Registr(f, "3F")
@@ -90,7 +75,7 @@ Public Class MeasurementTests
 
     <Fact>
     Sub Logger_settings_load_and_save_then_the_log_downloads_saves_and_clears()
-        Dim f = Připoj()
+        Dim f = Připojený()
         Dim c = f.uc_Datalogger_Cfg
         f.tsb_Datalogger_cfg.PerformClick()
         Assert.True(f.Panel_Datalogger_Cfg.Visible)

@@ -1,18 +1,6 @@
 <Collection("Hlavní okno")>
 Public Class PanelTests1
 
-    Shared Function Připojený() As Form_S_Config
-        Dim f = Ui.Hlavní
-        If f.Připojení <> Form_S_Config.Typ_Komunikace.COM Then Ui.Odpoj() : f.tsb_Nastavení_Portu.PerformClick()
-        Return f
-    End Function
-
-    Shared Function Registr(ByVal f As Form_S_Config, ByVal Adresa As String) As String
-        Dim r As String = ""
-        f.Data_Debug(">**R" & Adresa, r)
-        Return r
-    End Function
-
     ''' <summary>Start level, then edge:threshold/hysteresis of each point, per output LED;TOC;relay;binary.</summary>
     Shared Function Body(ByVal f As Form_S_Config) As String
         Dim s = ""

@@ -1,24 +1,6 @@
 <Collection("Hlavní okno")>
 Public Class PanelTests2
 
-    Private Function Připojený() As Form_S_Config
-        Dim f = Ui.Hlavní
-        If f.Připojení <> Form_S_Config.Typ_Komunikace.COM Then
-            Ui.Odpoj()
-            f.tsb_Nastavení_Portu.PerformClick()
-        End If
-        Return f
-    End Function
-
-    Private Function R(ByVal f As Form_S_Config, ByVal ParamArray Adresy() As String) As String
-        Dim s As String = "", v As String = ""
-        For Each a In Adresy
-            f.Data_Debug(">**R" & a, v)
-            s &= v
-        Next
-        Return s
-    End Function
-
     Private Sub W(ByVal f As Form_S_Config, ByVal ParamArray Zápisy() As String)
         For Each z In Zápisy
             f.Data_Debug(">**W" & z, "")
@@ -36,7 +18,7 @@ Public Class PanelTests2
             f.uc_Filtr.nud_k.Value = 0.8D
             Assert.True(f.tsb_Konfig_Save.Enabled)
             f.tsb_Konfig_Save.PerformClick()
-            Assert.Equal("7ECCCCCD7CCCCCCC", R(f, "25", "26"))
+            Assert.Equal("7ECCCCCD7CCCCCCC", Registr(f, "25", "26"))
             f.TabControl_Filtr.SelectedIndex = 1
             Assert.Equal(0.8, f.uc_Filtr.nud_k.Value, 3)
         Finally
@@ -56,7 +38,7 @@ Public Class PanelTests2
                 .nud_hod.Value = 3
                 Assert.True(f.tsb_Konfig_Save.Enabled)
                 f.tsb_Konfig_Save.PerformClick()
-                Assert.Equal("03030F0A", R(f, "72"))
+                Assert.Equal("03030F0A", Registr(f, "72"))
                 f.tsb_Konfig_Load.PerformClick()
                 Assert.Equal(3D, .nud_hod.Value)
             Finally
@@ -82,7 +64,7 @@ Public Class PanelTests2
                     .nud_p_H.Value = 5000
                     Assert.True(f.tsb_Konfig_Save.Enabled)
                     f.tsb_Konfig_Save.PerformClick()
-                    Assert.Equal("00879C4001899C40007F80002020205061202020", R(f, "58", "57", "56", "55", "54"))
+                    Assert.Equal("00879C4001899C40007F80002020205061202020", Registr(f, "58", "57", "56", "55", "54"))
                     f.tsb_Konfig_Load.PerformClick()
                     Assert.Equal(5000D, .nud_p_H.Value)
                 End With
@@ -105,7 +87,7 @@ Public Class PanelTests2
             f.uc_Jednotka.ComboBox1.SelectedIndex = 2
             Assert.True(f.tsb_Konfig_Save.Enabled)
             f.tsb_Konfig_Save.PerformClick()
-            Assert.Equal("00758312FFFFFFFF2020206B50612020", R(f, "3B", "3A", "3E", "3D"))
+            Assert.Equal("00758312FFFFFFFF2020206B50612020", Registr(f, "3B", "3A", "3E", "3D"))
             Assert.Equal("kPa", f.tssl_Jednotka.Text.Trim)
             f.tsb_Konfig_Load.PerformClick()
             Assert.Equal("kPa", f.uc_Jednotka.ComboBox1.Text)
@@ -127,8 +109,8 @@ Public Class PanelTests2
                 .rb_dig_vystup_3.Checked = True
                 Assert.True(f.tsb_Konfig_Save.Enabled)
                 f.tsb_Konfig_Save.PerformClick()
-                Assert.Equal("0120008402000104", R(f, "24", "6E"))
-                Assert.Equal("0502074003FFFFFF07FF0802", R(f, "6F", "70", "71"))
+                Assert.Equal("0120008402000104", Registr(f, "24", "6E"))
+                Assert.Equal("0502074003FFFFFF07FF0802", Registr(f, "6F", "70", "71"))
                 f.tsb_Konfig_Load.PerformClick()
                 Assert.True(.rb_dig_vystup_3.Checked And .gb_Modbus.Visible)
             Finally

@@ -1,18 +1,6 @@
 <Collection("Hlavní okno")>
 Public Class PanelTests3
 
-    Shared Function Připojený() As Form_S_Config
-        Dim f = Ui.Hlavní
-        If f.Připojení = Form_S_Config.Typ_Komunikace.NIC Then f.tsb_Nastavení_Portu.PerformClick()
-        Return f
-    End Function
-
-    Shared Function Registr(ByVal f As Form_S_Config, ByVal Adresa As String) As String
-        Dim r = ""
-        f.Data_Debug(">**R" & Adresa, r)
-        Return r
-    End Function
-
     ''' <summary>Writes registers given as "xx=HHHHHHHH" and reads the sensor info again, as a save does.</summary>
     Shared Sub Obnov(ByVal f As Form_S_Config, ByVal ParamArray Registry() As String)
         For Each r In Registry

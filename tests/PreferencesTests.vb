@@ -62,7 +62,7 @@ Public Class PreferencesTests
 
     <Fact>
     Sub F1_F12_and_Ctrl_F7_with_Ctrl_F8_switch_panels_and_factory_mode()
-        Dim f = MeasurementTests.Připoj()
+        Dim f = Ui.Připojený()
         Dim Výroba = Function() {f.tsb_Osazení.Enabled, f.tsb_Typové_označení.Enabled, f.tsb_Limity_rozsahu.Enabled}
         Klávesa(f, Keys.Control Or Keys.F7)
         Klávesa(f, Keys.F1)

@@ -32,6 +32,26 @@ Module Ui
         End Select
     End Sub
 
+    ''' <summary>The main form connected through the port button to the sensor stand-in on COM3.</summary>
+    Public Function Připojený() As Form_S_Config
+        Dim f = Hlavní
+        If f.Připojení <> Form_S_Config.Typ_Komunikace.COM Then
+            Odpoj()
+            f.tsb_Nastavení_Portu.PerformClick()
+        End If
+        Return f
+    End Function
+
+    ''' <summary>Registers read through the program's own Data_Debug, joined.</summary>
+    Public Function Registr(ByVal f As Form_S_Config, ByVal ParamArray Adresy() As String) As String
+        Dim s As String = "", v As String = ""
+        For Each a In Adresy
+            f.Data_Debug(">**R" & a, v)
+            s &= v
+        Next
+        Return s
+    End Function
+
     ''' <summary>Runs the message loop until the condition holds or the time runs out.</summary>
     Public Function Počkej(ByVal Podmínka As Func(Of Boolean), Optional ByVal ms As Integer = 5000) As Boolean
         Dim Konec = DateTime.Now.AddMilliseconds(ms)
