@@ -78,6 +78,9 @@ Partial Public Class Form_S_Config
                 Desetinný_oddělovač = ","
         End Select
 
+        ' The form starts in the disconnected state; a connection enables the buttons.
+        Tlačítka_Disable()
+
         ' The timer starts last, so the saved preferences are already applied when it fires.
         Timer_Startup.Start()
 
@@ -216,6 +219,7 @@ Partial Public Class Form_S_Config
             End If
             FT_Description = Strings.Left(TempDevString, InStr(1, TempDevString, Chr(0)) - 1)
             TextBox_USB_Description.Text = FT_Description
+            TextBox_USB_Serial_Number.Text = dgv_USB.Item(1, DeviceIndex).Value
 
             Select Case FT_Description
                 Case "QuareLin"

@@ -113,6 +113,19 @@ Partial Public Class Form_S_Config
             If CBool(CallByName(Tlačítko_portu(i), "Checked", CallType.Get)) Then Vybraný_port = "COM" & i.ToString
         Next
     End Sub
+
+    Private Sub RadioButton_Baudrate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        RadioButton18.CheckedChanged, _
+        RadioButton19.CheckedChanged, _
+        RadioButton20.CheckedChanged, _
+        RadioButton21.CheckedChanged, _
+        RadioButton22.CheckedChanged, _
+        RadioButton23.CheckedChanged, _
+        RadioButton24.CheckedChanged
+
+        ' Each button's text is its baud rate.
+        If CType(sender, RadioButton).Checked Then SerialPort1.BaudRate = CInt(CType(sender, RadioButton).Text)
+    End Sub
     Sub COM_Data_Debug(ByVal SendString As String, ByRef ReplyString As String)
         Debug.Print("-> " & SendString)
         COM_Data(SendString, ReplyString, Prodleva.Krátká)
@@ -184,7 +197,7 @@ Partial Public Class Form_S_Config
 
         If SerialPort1.IsOpen Then
             SerialPort1.Close()
-            Button_Pripojit_Click()
+            Button_Odpojit_Click()
         End If
 
         For iPort = 1 To 12

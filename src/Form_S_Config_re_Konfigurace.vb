@@ -285,6 +285,7 @@ Partial Public Class Form_S_Config
 
         tssl_Port.PerformStep()
         Data_Debug(">**R3F", Me.uc_Nulovací_ofset.Nastavení)
+        Me.uc_Nulovací_ofset.Jednotka = tssl_Jednotka.Text
 
         Probíhá_čtení_konfigurace = False
     End Sub
@@ -582,7 +583,7 @@ Partial Public Class Form_S_Config
 
                 tssl_Port.PerformStep()
                 Data_Debug(">**R60", Limit)
-                If Temp_Limit = "FFFFFFFF" Then Exit Sub
+                If Limit = "FFFFFFFF" Then Exit Sub
 
 
                 tssl_Port.PerformStep()

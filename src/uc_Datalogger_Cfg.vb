@@ -27,7 +27,11 @@ Public Class uc_Datalogger_Cfg
 
                 ' Digits 1 and 3 must stay the bit-6 and bit-4 positions the getter writes.
                 rb_z0.Checked = LanriZa.StrHextoStrBin(value.Substring(0, 2)).Substring(1, 1) = "1"
+                rb_z1.Checked = Not rb_z0.Checked
                 rb_Y.Checked = LanriZa.StrHextoStrBin(value.Substring(0, 2)).Substring(3, 1) = "1"
+                rb_X.Checked = Not rb_Y.Checked
+            Else
+                rb_off.Checked = True
             End If
 
         End Set

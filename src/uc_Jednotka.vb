@@ -35,6 +35,9 @@ Public Class uc_Jednotka
 
                 Try
                     j = NumtoCrHexStr(a / b)
+                    ' Saved first because setting SelectedIndex runs
+                    ' ComboBox1_SelectedIndexChanged, which overwrites b.
+                    Dim aa As Single = b
                     ComboBox1.SelectedIndex = 0
                     ' With no match the index stays 0, the custom entry.
                     For i As Byte = 1 To ComboBox1.Items.Count
@@ -47,9 +50,9 @@ Public Class uc_Jednotka
                     If ComboBox1.SelectedIndex = 0 Then
                         rb_2.Checked = True
                         TextBox1.Text = X_name
-                        ' Throws if b lies outside 0 to 100000000, and the catch then resets j to
+                        ' Throws if aa lies outside 0 to 100000000, and the catch then resets j to
                         ' ratio 1.
-                        NumericUpDown1.Value = b
+                        NumericUpDown1.Value = aa
                     End If
                 Catch
                     j = NumtoCrHexStr(1)
@@ -89,10 +92,10 @@ Public Class uc_Jednotka
 
                 Try
                     j = NumtoCrHexStr(a / b)
-                    ComboBox1.SelectedIndex = 0
                     ' Saved first because setting SelectedIndex runs
                     ' ComboBox1_SelectedIndexChanged, which overwrites b.
                     Dim aa As Single = b
+                    ComboBox1.SelectedIndex = 0
                     For i As Byte = 1 To ComboBox1.Items.Count
                         If ComboBox1.Items(i - 1) = X_name Then
                             ComboBox1.SelectedIndex = i - 1

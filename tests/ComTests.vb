@@ -41,6 +41,9 @@ Public Class ComTests
         Assert.False(f.tssl_Port.Connected)
         Assert.Equal("", f.tssl_Info.Text_M)
         Assert.False(f.tsb_Nastavení_filtru.Enabled)
+        f.RadioButton21.Checked = True
+        Assert.Equal(19200, f.SerialPort1.BaudRate)
+        f.RadioButton20.Checked = True
     End Sub
 
 End Class

@@ -87,8 +87,15 @@ Public Class MeasurementTests
         Assert.Equal("17000002", Registr(f, "73"))
         f.tsb_Konfig_Load.PerformClick()
         Assert.Equal(2D, c.nud_sec.Value)
-        c.nud_sec.Value = 1
-        f.tsb_Konfig_Save.PerformClick()
+        f.Data_Debug(">**W7307000002", "")
+        f.tsb_Konfig_Load.PerformClick()
+        Assert.True(c.rb_z1.Checked And c.rb_X.Checked)
+        Assert.Equal("07000002", c.Nastaveni)
+        f.Data_Debug(">**W73FFFFFFFF", "")
+        f.tsb_Konfig_Load.PerformClick()
+        Assert.True(c.rb_off.Checked)
+        Assert.Equal("FFFFFFFF", c.Nastaveni)
+        f.Data_Debug(">**W7317000001", "")
 
         f.tsmi_do_tečka.PerformClick()
         f.tsb_data_load.PerformClick()

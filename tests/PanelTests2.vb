@@ -169,7 +169,9 @@ Public Class PanelTests2
             Dim s = .Nastavení_new
             Assert.Equal(Hex & "FFFFFFFF" & LanriZa.StrChartoStrHex(Název).ToUpper, s.ToUpper)
             f.tsb_Jednotka.PerformClick()
-            .Nastavení_new = s
+            .NumericUpDown1.Value = 5
+            ' As Load hands it: R3C (unused), then R3B, which the getter gives first, then the name.
+            .Nastavení_new = "FFFFFFFF" & s.Remove(8, 8)
             Assert.Equal(i, .ComboBox1.SelectedIndex)
             If i = 0 Then Assert.Equal("hPa 100.000", .TextBox1.Text & " " & .NumericUpDown1.Value.ToString("0.000"))
         End With

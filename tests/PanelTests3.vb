@@ -87,6 +87,7 @@ Public Class PanelTests3
         Dim o = f.uc_Nulovací_ofset
         Klepni(f, f.tsb_Nulovací_hodnota)
         Assert.Equal(12.5D, o.nud_ofset_value.Value)
+        Assert.Equal("Pa", o.Jednotka.Trim)
         o.nud_ofset_value.Value = 20
         Assert.True(f.tsb_Konfig_Save.Enabled)
         Try
@@ -188,8 +189,11 @@ Public Class PanelTests3
             Assert.Equal("32353030", Registr(f, "A4"))
             f.tsb_Konfig_Load.PerformClick()
             Assert.Equal(4000D, l.nud_max_high.Value)
+            f.Data_Debug(">**W60FFFFFFFF", "")
+            f.tsb_Konfig_Load.PerformClick()
+            Assert.Equal(4000D, l.nud_max_high.Value)
         Finally
-            Obnov(f, "62=008AEA60", "5F=FFFFFFFF", "5E=FFFFFFFF", "5A=20202020", "59=20205061", "A7=FFFFFFFF", "A6=FFFFFFFF", "A5=FFFFFFFF", "A4=FFFFFFFF")
+            Obnov(f, "60=007F8000", "62=008AEA60", "5F=FFFFFFFF", "5E=FFFFFFFF", "5A=20202020", "59=20205061", "A7=FFFFFFFF", "A6=FFFFFFFF", "A5=FFFFFFFF", "A4=FFFFFFFF")
             Výroba(f)
         End Try
     End Sub

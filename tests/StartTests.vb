@@ -8,6 +8,7 @@ Public Class StartTests
         Assert.True(f.ts_Tlačítková_lišta.Visible)
         Assert.Equal(Global.S_Config.My.Resources.str_lib_ok, f.Label_stav_knihovny.Text)
         Assert.Same(f.Panel_Uvod, Ui.Panel_po_startu)
+        Assert.False(Ui.Konfigurace_po_načtení)
     End Sub
 
 End Class

@@ -7,11 +7,15 @@ Module Ui
     ''' <summary>Which panel the startup timer left shown when the form first opened.</summary>
     Public Panel_po_startu As Panel
 
+    ''' <summary>Whether a configuration button was usable as soon as the form had loaded, before any connection.</summary>
+    Public Konfigurace_po_načtení As Boolean
+
     Public ReadOnly Property Hlavní As Form_S_Config
         Get
             Dim f = Global.S_Config.My.MyProject.Forms.Form_S_Config
             If Not f.Visible Then
                 f.Show()
+                Konfigurace_po_načtení = f.tsb_Analogový_výstup.Enabled
                 Počkej(Function() Not f.Timer_Startup.Enabled, 8000)
                 Panel_po_startu = If(f.Panel_Uvod.Visible, f.Panel_Uvod, If(f.Panel_USB_Port.Visible, f.Panel_USB_Port, Nothing))
             End If

@@ -11,6 +11,7 @@ Public Class UsbTests
             Assert.True(f.Panel_USB_Port.Visible)
             Assert.Equal("QuareLin", f.dgv_USB.Item(2, 0).Value)
             Assert.Equal("QL000001", f.dgv_USB.Item(1, 0).Value)
+            Assert.Equal("QL000001", f.TextBox_USB_Serial_Number.Text)
             Assert.Equal(Form_S_Config.Typ_Komunikace.USB, f.Připojení)
             Assert.Equal(Global.S_Config.My.Resources.str_pripojeno_usb, f.tssl_Port.Text)
             Assert.Equal("S 9.05", f.tssl_Info.Text_L)
