@@ -217,6 +217,9 @@ Public Class StatusLabel_Xc
 
     Sub New()
         MyBase.New(New uc_StatusLabel_Xc)
+        ' Mono aligns the control only when the item moves: centred while "Nepřipojeno" was shown, it
+        ' stayed off its item once the text widened it again.
+        ControlAlign = ContentAlignment.MiddleLeft
     End Sub
 
     Public Overrides Property Text() As String
