@@ -237,8 +237,10 @@ Partial Public Class Form_S_Config
                 Exit Sub
             End If
 
+            ' A failed setup step closes the opened device again.
             FT_Status = FT_ResetDevice(FT_Handle)
             If FT_Status <> FT_OK Then
+                FT_Close(FT_Handle)
                 Exit Sub
             End If
 
@@ -246,22 +248,26 @@ Partial Public Class Form_S_Config
             ' are not read as replies.
             FT_Status = FT_Purge(FT_Handle, 3)
             If FT_Status <> FT_OK Then
+                FT_Close(FT_Handle)
                 Exit Sub
             End If
 
             ' The port is set to 9600 baud with 8 data bits and no flow control.
             FT_Status = FT_SetBaudRate(FT_Handle, 9600)
             If FT_Status <> FT_OK Then
+                FT_Close(FT_Handle)
                 Exit Sub
             End If
 
             FT_Status = FT_SetDataCharacteristics(FT_Handle, 8, 0, 0)
             If FT_Status <> FT_OK Then
+                FT_Close(FT_Handle)
                 Exit Sub
             End If
 
             FT_Status = FT_SetFlowControl(FT_Handle, 0, 0, 0)
             If FT_Status <> FT_OK Then
+                FT_Close(FT_Handle)
                 Exit Sub
             End If
 

@@ -111,7 +111,7 @@ Partial Public Class Form_S_Config
             ' A first word of "FFFFFFFF" marks an unused point, and no address is spent on it.
             If Not Str_2stv_b(n).Equals("FFFFFFFF") Then
                 ' A reply of "!" counts as success. Any other reply stops the writing at the
-                ' current address.
+                ' current address, and no end word follows.
                 Data_Debug(">**W" & Hex(addr).ToString & Str_2stv_b(n), chyba) : If Not chyba = "!" Then Exit For   'Hodnoty od 0 do 19
                 addr = addr - 1
                 Data_Debug(">**W" & Hex(addr).ToString & Str_2stv_b(n + 1), chyba) : If Not chyba = "!" Then Exit For   'Hodnoty od 20 do 39
@@ -121,11 +121,12 @@ Partial Public Class Form_S_Config
 
         ' When fewer than 32 words were written, an "FFFFFFFF" word goes at the next address. Its
         ' type field reads 31, which the decoder treats as "no output", so decoding stops there.
-        ' Example: 3 pairs fill 159 to 154, and the end word goes to 153.
-        If addr > 127 Then
+        ' Example: 3 pairs fill 159 to 154, and the end word goes to 153. After a refused write
+        ' nothing more is written and the error is reported.
+        If addr > 127 And (chyba = "" Or chyba = "!") Then
             Data_Debug(">**W" & Hex(addr).ToString & "FFFFFFFF", chyba)
-            If Not chyba = "!" Then ListBox4.Items.Add("chyba komunikace")
         End If
+        If Not chyba = "!" Then ListBox4.Items.Add("chyba komunikace")
         tssl_Port.Value = 15
 
     End Sub
@@ -511,7 +512,7 @@ Partial Public Class Form_S_Config
             Str_2stv_b(8) = "FFFFFFFF"
         End If
 
-        tsb_Konfig_Save.Enabled = True
+        tsb_Save_Update()
     End Sub
 
 End Class

@@ -566,8 +566,9 @@ Partial Public Class Form_S_Config
 
                 tssl_Port.PerformStep()
                 Data_Debug(">**R3B", Temp_Limit)
-                ' FFFFFFFF is treated as a register with no valid limit, and loading stops there.
-                If Temp_Limit = "FFFFFFFF" Then Exit Sub
+                ' FFFFFFFF is treated as a register with no valid limit, and loading stops there;
+                ' Exit Select still clears Probíhá_čtení_konfigurace below.
+                If Temp_Limit = "FFFFFFFF" Then Exit Select
 
                 ' Firmware S 1. to S 6. stores the pascal multiple in R3B. Later firmware derives
                 ' it from the unit factor, which is 1 after Reset or when the unit register reads
@@ -583,38 +584,38 @@ Partial Public Class Form_S_Config
 
                 tssl_Port.PerformStep()
                 Data_Debug(">**R60", Limit)
-                If Limit = "FFFFFFFF" Then Exit Sub
+                If Limit = "FFFFFFFF" Then Exit Select
 
 
                 tssl_Port.PerformStep()
                 Data_Debug(">**R62", Temp_Limit)
-                If Temp_Limit = "FFFFFFFF" Then Exit Sub
+                If Temp_Limit = "FFFFFFFF" Then Exit Select
 
 
                 Limit &= Temp_Limit
 
                 tssl_Port.PerformStep()
                 Data_Debug(">**R61", Temp_Limit)
-                If Temp_Limit = "FFFFFFFF" Then Exit Sub
+                If Temp_Limit = "FFFFFFFF" Then Exit Select
 
 
                 Limit &= Temp_Limit
 
                 tssl_Port.PerformStep()
                 Data_Debug(">**R5B", Temp_Limit)
-                If Temp_Limit = "FFFFFFFF" Then Exit Sub
+                If Temp_Limit = "FFFFFFFF" Then Exit Select
 
                 Limit &= Temp_Limit
 
                 tssl_Port.PerformStep()
                 Data_Debug(">**R5D", Temp_Limit)
-                If Temp_Limit = "FFFFFFFF" Then Exit Sub
+                If Temp_Limit = "FFFFFFFF" Then Exit Select
 
                 Limit &= Temp_Limit
 
                 tssl_Port.PerformStep()
                 Data_Debug(">**R5C", Temp_Limit)
-                If Temp_Limit = "FFFFFFFF" Then Exit Sub
+                If Temp_Limit = "FFFFFFFF" Then Exit Select
 
                 Limit &= Temp_Limit
 

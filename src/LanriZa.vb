@@ -6,6 +6,8 @@ Public Class LanriZa
             ' E.g. 6 gives E = 2 and mantissa 1.5, so 01000000 11000000 00000000 00000000.
             Dim Xlog2 As Single = Log(Abs(X), 2)
             Dim E = CLng(Floor(Xlog2))
+            ' The Single logarithm rounds up just below a power of two (1023.9999 gives 10).
+            If Abs(X) < Pow(2, E) Then E = E - 1
             Dim My As Single = Pow(2, E)
             Dim M2 As Single = Abs(X) / My
             Dim M3 = M2 * (Pow(2, 23))
@@ -221,10 +223,10 @@ Public Class LanriZa
 
     Public Shared Function Firmware_Od_Verze(ByVal X As String) As Boolean
         Try
-            ' Skips the two-character prefix and turns dots into commas before parsing, so "S 6.1"
-            ' reads 6.1; any failure counts as new enough.
-            Dim Firmware_Verze = Convert.ToSingle(Form_S_Config.Firmware.Substring(2).Replace(".", ","))
-            Dim Test_Verze = Convert.ToSingle(X.Substring(2).Replace(".", ","))
+            ' Skips the two-character prefix and parses the rest with a decimal point whatever the
+            ' culture, so "S 6.1" reads 6.1; any failure counts as new enough.
+            Dim Firmware_Verze = Convert.ToSingle(Form_S_Config.Firmware.Substring(2), Globalization.CultureInfo.InvariantCulture)
+            Dim Test_Verze = Convert.ToSingle(X.Substring(2), Globalization.CultureInfo.InvariantCulture)
             Return (Firmware_Verze >= Test_Verze)
         Catch ex As Exception
             Return True

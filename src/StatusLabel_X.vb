@@ -51,7 +51,7 @@ Public Class StatusLabel_X0
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         ' The base paints first so the sunken border drawn next stays on top.
         MyBase.OnPaint(e)
-        ControlPaint.DrawBorder3D(e.Graphics, e.ClipRectangle, Border3DStyle.SunkenOuter)
+        ControlPaint.DrawBorder3D(e.Graphics, New Rectangle(Point.Empty, Size), Border3DStyle.SunkenOuter)
     End Sub
 
     Protected Overrides ReadOnly Property DefaultMargin() As Padding
@@ -117,7 +117,7 @@ Public Class StatusLabel_X1
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
-        ControlPaint.DrawBorder3D(e.Graphics, e.ClipRectangle, Border3DStyle.SunkenOuter)
+        ControlPaint.DrawBorder3D(e.Graphics, New Rectangle(Point.Empty, Size), Border3DStyle.SunkenOuter)
     End Sub
 
     Protected Overrides ReadOnly Property DefaultMargin() As Padding
@@ -190,7 +190,7 @@ Public Class StatusLabel_X2
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
-        ControlPaint.DrawBorder3D(e.Graphics, e.ClipRectangle, Border3DStyle.SunkenOuter)
+        ControlPaint.DrawBorder3D(e.Graphics, New Rectangle(Point.Empty, Size), Border3DStyle.SunkenOuter)
     End Sub
     Protected Overrides ReadOnly Property DefaultMargin() As Padding
         Get

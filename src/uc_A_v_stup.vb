@@ -242,6 +242,8 @@ Public Class uc_A_výstup
 
                     k_2 = (Emax - Emin) / (DACmaxT2 - DACminT2)
                     q_2 = Emin - DACminT2 * k_2
+                    ' Single division by zero gives Infinity or NaN, not an exception.
+                    If DACmaxT1 = DACminT1 Or DACmaxT2 = DACminT2 Then Throw New DivideByZeroException()
                 Catch
                     'Došlo k dělení nulovou hodnotou
                     Me.Enabled = False
@@ -591,7 +593,7 @@ Public Class uc_A_výstup
                 Else
                     Ki = Convert.ToSingle(nud_Kp.Value) * k_novy * tv / Convert.ToSingle(nud_Ti.Value)
                     'INIT: R4: Iawmax - Hodnota Integ. složky pro zamezení integrátorového rozvu
-                    ret_val = ret_val + NumtoCrNumStrHex2((Emax + Convert.ToSingle(nud_X0.Value)) / Ki / (Convert.ToSingle(nud_Kp.Value) * k_novy))
+                    ret_val = ret_val + NumtoCrNumStrHex2((Emax - Convert.ToSingle(nud_X0.Value)) / Ki / (Convert.ToSingle(nud_Kp.Value) * k_novy))
                     'INIT: R5: Iawmin - Hodnota integ. složky pro zamezení integrátorového rozvu
                     ret_val += NumtoCrNumStrHex2((Emin - Convert.ToSingle(nud_X0.Value)) / Ki / (Convert.ToSingle(nud_Kp.Value) * k_novy))
                 End If

@@ -235,10 +235,10 @@ Public Class uc_B_výstup
                     If X1 > 0 Then
                         Nud_Set(nud_Hrana_1, X2 * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q)
                         nud_Hrana_1.Visible = True
-                        ' Hysteresis is the distance between the two thresholds, scaled like the
-                        ' edge. With k = 2 and q = 0, X2 = 3 and X3 = 2.5 give edge 6 and
-                        ' hysteresis 1.
-                        Nud_Set(nud_Hystereze_1, Math.Abs(X2 - X3) * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q)
+                        ' Hysteresis is the distance between the two thresholds, scaled by k
+                        ' alone, since the offset q cancels in a difference. With k = 2 and q = 1,
+                        ' X2 = 3 and X3 = 2.5 give edge 7 and hysteresis 1.
+                        Nud_Set(nud_Hystereze_1, Math.Abs(X2 - X3) * Form_S_Config.Jednotka.k)
                         nud_Hystereze_1.Visible = True
                     Else
                         nud_Hrana_1.Visible = False
@@ -252,7 +252,7 @@ Public Class uc_B_výstup
                     If X1 > 0 Then
                         Nud_Set(nud_Hrana_2, X2 * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q)
                         nud_Hrana_2.Visible = True
-                        Nud_Set(nud_Hystereze_2, Math.Abs(X2 - X3) * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q)
+                        Nud_Set(nud_Hystereze_2, Math.Abs(X2 - X3) * Form_S_Config.Jednotka.k)
                         nud_Hystereze_2.Visible = True
                     Else
                         nud_Hrana_2.Visible = False
@@ -266,7 +266,7 @@ Public Class uc_B_výstup
                     If X1 > 0 Then
                         Nud_Set(nud_Hrana_3, X2 * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q)
                         nud_Hrana_3.Visible = True
-                        Nud_Set(nud_Hystereze_3, Math.Abs(X2 - X3) * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q)
+                        Nud_Set(nud_Hystereze_3, Math.Abs(X2 - X3) * Form_S_Config.Jednotka.k)
                         nud_Hystereze_3.Visible = True
                     Else
                         nud_Hrana_3.Visible = False
@@ -280,7 +280,7 @@ Public Class uc_B_výstup
                     If X1 > 0 Then
                         Nud_Set(nud_Hrana_4, X2 * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q)
                         nud_Hrana_4.Visible = True
-                        Nud_Set(nud_Hystereze_4, Math.Abs(X2 - X3) * Form_S_Config.Jednotka.k + Form_S_Config.Jednotka.q)
+                        Nud_Set(nud_Hystereze_4, Math.Abs(X2 - X3) * Form_S_Config.Jednotka.k)
                         nud_Hystereze_4.Visible = True
                     Else
                         nud_Hrana_4.Visible = False

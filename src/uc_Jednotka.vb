@@ -117,11 +117,12 @@ Public Class uc_Jednotka
     End Property
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        ' b is the unit's size in pascals. Index 0 is the custom unit. Indexes 8 and 11 share
-        ' 133.322.
+        ' b is the unit's size in pascals. Index 0 is the custom unit, whose zero factor is stored
+        ' as 1, as in TextBox1_TextChanged. Indexes 8 and 11 share 133.322.
         Select Case ComboBox1.SelectedIndex
             Case 0
                 b = NumericUpDown1.Value
+                If b = 0 Then b = 1
             Case 1
                 b = 1
             Case 2

@@ -41,12 +41,12 @@ Public Class uc_Korekce_citlivosti
                 Else
                     a = 1.0#
                 End If
-                ' Clamps the magnitude to 0.9–1.1 and keeps the sign.
+                ' Clamps the magnitude to 0.9–1.1 and keeps the sign; zero becomes 0.9.
                 If Math.Abs(a) > korekce_max Then
                     a = Math.Sign(a) * korekce_max
                 End If
                 If Math.Abs(a) < korekce_min Then
-                    a = Math.Sign(a) * korekce_min
+                    a = If(a < 0, -korekce_min, korekce_min)
                 End If
                 tb_aktualni_korekce_l.Text = a.ToString("0.000")
                 If l_h.Visible = True Then
@@ -59,7 +59,7 @@ Public Class uc_Korekce_citlivosti
                         b = Math.Sign(b) * korekce_max
                     End If
                     If Math.Abs(b) < korekce_min Then
-                        b = Math.Sign(b) * korekce_min
+                        b = If(b < 0, -korekce_min, korekce_min)
                     End If
                     tb_aktualni_korekce_h.Text = b.ToString("0.000")
                 End If
@@ -76,17 +76,23 @@ Public Class uc_Korekce_citlivosti
     End Sub
 
     Private Sub nud_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nud_l.ValueChanged, nud_h.ValueChanged
-        ' Keeps each spinner times its stored constant between 0.9 and 1.1. For example, a = 1.05
-        ' with nud_l = 1.1 gives 1.155, so nud_l becomes 1.1 / 1.05 ≈ 1.048. Each assignment
-        ' re-enters this handler.
+        ' Keeps each spinner times its stored constant between 0.9 and 1.1; a shared correction
+        ' also keeps nud_l times b there. For example, a = 1.05 with nud_l = 1.1 gives 1.155, so
+        ' nud_l becomes 1.1 / 1.05 ≈ 1.048. Each assignment re-enters this handler.
         If Math.Abs(nud_l.Value * a) < korekce_min Then
             nud_l.Value = Math.Sign(nud_l.Value) * korekce_min / a
+        End If
+        If Zlom And cb_společná_korekce.Checked And Math.Abs(nud_l.Value * b) < korekce_min Then
+            nud_l.Value = Math.Sign(nud_l.Value) * korekce_min / b
         End If
         If Math.Abs(nud_h.Value * b) < korekce_min Then
             nud_h.Value = Math.Sign(nud_h.Value) * korekce_min / b
         End If
         If Math.Abs(nud_l.Value * a) > korekce_max Then
             nud_l.Value = Math.Sign(nud_l.Value) * korekce_max / a
+        End If
+        If Zlom And cb_společná_korekce.Checked And Math.Abs(nud_l.Value * b) > korekce_max Then
+            nud_l.Value = Math.Sign(nud_l.Value) * korekce_max / b
         End If
         If Math.Abs(nud_h.Value * b) > korekce_max Then
             nud_h.Value = Math.Sign(nud_h.Value) * korekce_max / b

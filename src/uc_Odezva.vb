@@ -119,13 +119,15 @@ Public Class uc_Odezva
             Next
         End Try
 
-        PictureBox_Odezva.CreateGraphics.Clear(Color.White)                                 'smaže to
-        PictureBox_Odezva.CreateGraphics.DrawImage(PictureBox_Odezva.Image, 0, 0)       'překreslí rám
-        PictureBox_Odezva.CreateGraphics.DrawString("0", aFont, Brushes.Black, 35, 115)
-        PictureBox_Odezva.CreateGraphics.DrawString(nud_časová_osa.Value.ToString.PadLeft(5), aFont, Brushes.Black, 123, 115)
-        PictureBox_Odezva.CreateGraphics.DrawString((nud_časová_osa.Value * 2).ToString.PadLeft(5), aFont, Brushes.Black, 223, 115)
-        PictureBox_Odezva.CreateGraphics.DrawString("ms", aFont, Brushes.Black, 270, 115)
-        PictureBox_Odezva.CreateGraphics.DrawLines(Pens.Green, aPoint)                  'překreslí schodiště
+        Using g As Graphics = PictureBox_Odezva.CreateGraphics
+            g.Clear(Color.White)                                 'smaže to
+            g.DrawImage(PictureBox_Odezva.Image, 0, 0)       'překreslí rám
+            g.DrawString("0", aFont, Brushes.Black, 35, 115)
+            g.DrawString(nud_časová_osa.Value.ToString.PadLeft(5), aFont, Brushes.Black, 123, 115)
+            g.DrawString((nud_časová_osa.Value * 2).ToString.PadLeft(5), aFont, Brushes.Black, 223, 115)
+            g.DrawString("ms", aFont, Brushes.Black, 270, 115)
+            g.DrawLines(Pens.Green, aPoint)                  'překreslí schodiště
+        End Using
     End Sub
 
     Private Sub uc_Odezva_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint

@@ -61,13 +61,15 @@ Public Class PanelTests1
         End Try
     End Sub
 
-    ''' <summary>Words from R9F down: LED with four points starting on; then relay and binary output alone.</summary>
+    ''' <summary>Words from R9F down: LED with four points starting on; then relay and binary output alone,
+    ''' in a unit with an offset q (thresholds move by q, hysteresis does not).</summary>
     <Theory>
-    <InlineData("C288FA00 3288E100 02899600 32898980 8289BB80 3289AF00 0289FA00 B289E100", "1 2:1000/100 1:1200/100 2:1500/100 1:2000/200;0;0;0;")>
-    <InlineData("06879600 F286FA00 C888AF00 B288A280", "0;0;0 1:300/50;1 2:700/50;")>
-    Sub Two_state_words_decode_to_the_panel_and_encode_back_unchanged(ByVal Slova As String, ByVal Obraz As String)
+    <InlineData("C288FA00 3288E100 02899600 32898980 8289BB80 3289AF00 0289FA00 B289E100", 0.0F, "1 2:1000/100 1:1200/100 2:1500/100 1:2000/200;0;0;0;")>
+    <InlineData("06879600 F286FA00 C888AF00 B288A280", 100.0F, "0;0;0 1:400/50;1 2:800/50;")>
+    Sub Two_state_words_decode_to_the_panel_and_encode_back_unchanged(ByVal Slova As String, ByVal q As Single, ByVal Obraz As String)
         Dim f = Připojený()
         Dim w = (Slova & " FFFFFFFF").Split(" "c), Původní(w.Length - 1) As String
+        f.Jednotka.q = q
         Try
             For i = 0 To w.Length - 1
                 Původní(i) = Registr(f, Hex(159 - i))
@@ -77,6 +79,7 @@ Public Class PanelTests1
             Assert.Equal(Obraz, Body(f))
             Assert.Equal(Slova, String.Join(" ", Array.FindAll(f.Str_2stv_b, Function(s) s IsNot Nothing AndAlso s <> "FFFFFFFF")))
         Finally
+            f.Jednotka.q = 0
             For i = 0 To w.Length - 1
                 f.Data_Debug(">**W" & Hex(159 - i) & Původní(i), "")
             Next
@@ -105,6 +108,20 @@ Public Class PanelTests1
                 f.Data_Debug(">**W" & Adresy(i) & Před(i), "")
             Next
         End Try
+    End Sub
+
+    <Fact>
+    Sub PID_anti_windup_bounds_move_together_with_X0()
+        Dim f = Připojený()
+        f.tsb_Analogový_výstup.PerformClick()
+        Dim a = f.uc_A_výstup_G
+        a.nud_Kp.Value = 2 : a.nud_Ti.Value = 10 : a.nud_X0.Value = 10
+        ' Iawmax and Iawmin stand at 41 and 49 of Nastavení_PID.
+        Dim Před = a.Nastavení_PID
+        a.nud_X0.Value = 12
+        Dim Po = a.Nastavení_PID
+        Dim Posun = Function(i As Integer) LanriZa.CrNumStrHex2toNum(Po.Substring(i, 8)) - LanriZa.CrNumStrHex2toNum(Před.Substring(i, 8))
+        Assert.InRange(Posun(41) / Posun(49), 0.99F, 1.01F)
     End Sub
 
     ''' <summary>Init takes R37…R34 (or the G, H1, H2 rows), R23, e f g h, limits, external range and binary

@@ -74,11 +74,27 @@ Public Class PanelTests3
     <Theory>
     <InlineData("0080A000FFFFFFFF", "007F8CCC007F8000")>
     <InlineData("017E8000018C8000", "017EE666017F8CCC")>
+    <InlineData("0000000000000000", "007EE666007EE666")>
     Sub Sensitivity_correction_is_kept_between_0_9_and_1_1(ByVal Registry As String, ByVal Zapsáno As String)
         Dim f = Připojený()
         Klepni(f, f.tsb_Korekce_citlivosti)
         f.uc_Korekce_citlivosti.Nastavení = Registry
         Assert.Equal(Zapsáno, f.uc_Korekce_citlivosti.Nastavení)
+    End Sub
+
+    <Fact>
+    Sub Shared_sensitivity_correction_keeps_the_second_half_between_0_9_and_1_1()
+        Dim f = Připojený()
+        Klepni(f, f.tsb_Korekce_citlivosti)
+        Dim k = f.uc_Korekce_citlivosti
+        k.Nastavení = "007EE666007F8CCC"
+        k.cb_společná_korekce.Checked = True
+        Try
+            k.nud_l.Value = 1.2D
+            Assert.InRange(LanriZa.CrNumStrHex2toNum(k.Nastavení.Substring(8)), 0.9F, 1.1F)
+        Finally
+            k.cb_společná_korekce.Checked = False
+        End Try
     End Sub
 
     <Fact>
@@ -192,6 +208,7 @@ Public Class PanelTests3
             f.Data_Debug(">**W60FFFFFFFF", "")
             f.tsb_Konfig_Load.PerformClick()
             Assert.Equal(4000D, l.nud_max_high.Value)
+            Assert.False(f.Probíhá_čtení_konfigurace)
         Finally
             Obnov(f, "60=007F8000", "62=008AEA60", "5F=FFFFFFFF", "5E=FFFFFFFF", "5A=20202020", "59=20205061", "A7=FFFFFFFF", "A6=FFFFFFFF", "A5=FFFFFFFF", "A4=FFFFFFFF")
             Výroba(f)
