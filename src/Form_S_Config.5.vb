@@ -100,7 +100,8 @@ Partial Public Class Form_S_Config
     ''' are not in use are skipped, so the used pairs end up packed with no gaps.
     ''' </summary>
     Private Sub Konfig_Save_2() 'Ukládání konfigurace áèkových pamìtí 
-        Dim chyba As String = ""
+        ' Starts as a success, so an output with no points in use still gets its end word.
+        Dim chyba As String = "!"
         tssl_Port.Maximum = 15
         addr = 159
 
@@ -123,7 +124,7 @@ Partial Public Class Form_S_Config
         ' type field reads 31, which the decoder treats as "no output", so decoding stops there.
         ' Example: 3 pairs fill 159 to 154, and the end word goes to 153. After a refused write
         ' nothing more is written and the error is reported.
-        If addr > 127 And (chyba = "" Or chyba = "!") Then
+        If addr > 127 And chyba = "!" Then
             Data_Debug(">**W" & Hex(addr).ToString & "FFFFFFFF", chyba)
         End If
         If Not chyba = "!" Then ListBox4.Items.Add("chyba komunikace")
