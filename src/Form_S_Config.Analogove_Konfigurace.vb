@@ -7,7 +7,7 @@ Imports System.IO.Ports
 Partial Public Class Form_S_Config
     Inherits System.Windows.Forms.Form
 
-    Private Sub Konfig_Save_3()
+    Private Sub Konfig_Save_Analogový_výstup()
 
         'Opravené zpracování uložení konfigurace ZMĚŘENÍ měřiče pro převodní charakteristiku nový FIFO
 
@@ -299,9 +299,8 @@ Partial Public Class Form_S_Config
 
     End Sub
 
-    'Konfigurace sensor 8
     'ČTENÍ KONFIGURACE SENZORU MĚŘIČE
-    Sub Konfig_Load_8()
+    Sub Konfig_Load_Analogový_vstup()
 
         Dim msg As String = ""
         Dim dataline As String = ""
@@ -347,7 +346,7 @@ Partial Public Class Form_S_Config
     End Sub
 
     'ULOŽENÍ KONFIGURACE SENZORU MĚŘIČE
-    Sub Konfig_Save_8()
+    Sub Konfig_Save_Analogový_vstup()
 
         Dim msg As String
         msg = ""
@@ -380,8 +379,7 @@ Partial Public Class Form_S_Config
 
     End Sub
 
-    'Konfigurace sensor 9
-    Sub Konfig_Load_9()
+    Sub Konfig_Load_Jednotka()
 
         Dim msg As String = ""
         Dim dataline As String = ""
@@ -422,8 +420,7 @@ Partial Public Class Form_S_Config
 
     End Sub
 
-    'Konfigurace sensor 9
-    Sub Konfig_Save_9()
+    Sub Konfig_Save_Jednotka()
 
         Dim msg As String = ""
 
@@ -474,9 +471,8 @@ Partial Public Class Form_S_Config
 
     End Sub
 
-    'Konfigurace sensor 4
     'ČTENÍ KONFIGURACE SENZORU MĚŘIČE
-    Sub Konfig_Load_4()
+    Sub Konfig_Load_Filtr()
 
         Dim msg As String = ""
         Dim dataline As String = ""
@@ -509,7 +505,7 @@ Partial Public Class Form_S_Config
     End Sub
 
     'ULOŽENÍ KONFIGURACE SENZORU MĚŘIČE
-    Sub Konfig_Save_4()
+    Sub Konfig_Save_Filtr()
 
         Dim msg As String
         msg = ""
@@ -536,8 +532,7 @@ Partial Public Class Form_S_Config
 
     End Sub
 
-    'Konfigurace sensor 5
-    Sub Konfig_Save_5()
+    Sub Konfig_Save_Datalogger_Cfg()
 
         'ULOŽENÍ KONFIGURACE Datalogger
         tssl_Port.Maximum = 2
@@ -547,7 +542,7 @@ Partial Public Class Form_S_Config
 
     End Sub
 
-    Sub Konfig_Load_5()
+    Sub Konfig_Load_Datalogger_Cfg()
 
         Dim msg As String = ""
 
@@ -682,8 +677,7 @@ Partial Public Class Form_S_Config
     End Sub
 
 
-    'Konfigurace sensor 6
-    Sub Konfig_Save_6()
+    Sub Konfig_Save_Ventil()
         tssl_Port.Maximum = 2
         tssl_Port.PerformStep()
         Data_Debug(">**W72" & uc_Ventil.Nastaveni, "")
@@ -691,7 +685,7 @@ Partial Public Class Form_S_Config
 
     End Sub
 
-    Sub Konfig_Load_6()
+    Sub Konfig_Load_Ventil()
 
         Probíhá_čtení_konfigurace = True
 

@@ -4,7 +4,7 @@ Partial Public Class Form_S_Config
     ''' <summary>
     ''' Also handles Relé and E_bin changes, because the TOC return words read their first edges.
     ''' </summary>
-    Public Sub L2_Update() Handles B_výstup_TOC.Zmena, B_výstup_Relé.Zmena, B_výstup_E_bin.Zmena
+    Public Sub TOC_Update() Handles B_výstup_TOC.Zmena, B_výstup_Relé.Zmena, B_výstup_E_bin.Zmena
         If B_výstup_TOC.Hrana(0) Then
             ' Each edge word is 32 bits, sent as 8 hex digits. It holds a bit that is 0 only when
             ' Hrana is 1, then the start level bit, then code 00010, then 25 bits of pressure. The
@@ -60,7 +60,7 @@ Partial Public Class Form_S_Config
     ''' <summary>
     ''' Also handles E_bin changes, because the relay return words carry the E_bin first-edge bit.
     ''' </summary>
-    Public Sub L3_Update() Handles B_výstup_Relé.Zmena, B_výstup_E_bin.Zmena
+    Public Sub Relé_Update() Handles B_výstup_Relé.Zmena, B_výstup_E_bin.Zmena
         If B_výstup_Relé.Hrana(0) Then
             Str_2stv_b(17) = StrBintoStrHex(BooltoStr(CBool(B_výstup_Relé.Hrana(0) - 1)) & _
                BooltoStr(B_výstup_Relé.Startovní_úroveň) & "00011" & _
@@ -103,7 +103,7 @@ Partial Public Class Form_S_Config
             Str_2stv_b(24) = "FFFFFFFF"
         End If
     End Sub
-    Public Sub L4_Update() Handles B_výstup_E_bin.Zmena
+    Public Sub E_bin_Update() Handles B_výstup_E_bin.Zmena
         If B_výstup_E_bin.Hrana(0) Then
             Str_2stv_b(25) = StrBintoStrHex(BooltoStr(CBool(B_výstup_E_bin.Hrana(0) - 1)) & _
                BooltoStr(B_výstup_E_bin.Startovní_úroveň) & "00100" & _
@@ -143,7 +143,7 @@ Partial Public Class Form_S_Config
             Str_2stv_b(32) = "FFFFFFFF"
         End If
     End Sub
-    Private Sub Konfig_Load_3()
+    Private Sub Konfig_Load_Analogový_výstup()
         Dim str1 As String, str2 As String
         Dim R As String
         Dim R_bool As Boolean

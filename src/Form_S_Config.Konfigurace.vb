@@ -1,9 +1,9 @@
 Partial Public Class Form_S_Config
     Inherits System.Windows.Forms.Form
 
-#Region "QUARZ 24C PRESSURE MODUL"
+#Region "Digitální výstup"
 
-    Public Sub Konfig_Load_10()
+    Public Sub Konfig_Load_Digitální_výstup()
         ' This flag is raised only while device values are pushed into the controls, and cleared
         ' at the end.
         Probíhá_čtení_konfigurace = True
@@ -27,15 +27,16 @@ Partial Public Class Form_S_Config
         tssl_Port.PerformStep()
         Data_Debug(">**R71", Konfig_Reg71)
 
-        ' The layout is R24, 6E, 6F, 70, 71 with 8 hex digits each (40 characters). Konfig_Save_10
-        ' cuts it back at offsets 0, 8, 16, 24 and 32, so the order must match.
+        ' The layout is R24, 6E, 6F, 70, 71 with 8 hex digits each (40 characters).
+        ' Konfig_Save_Digitální_výstup cuts it back at offsets 0, 8, 16, 24 and 32, so the order
+        ' must match.
         Me.uc_D_výstup.Nastavení = Konfigurace & Konfig_Reg6E & Konfig_Reg6F & Konfig_Reg70 & Konfig_Reg71
 
         Probíhá_čtení_konfigurace = False
     End Sub
 
 
-    Public Sub Konfig_Save_10()
+    Public Sub Konfig_Save_Digitální_výstup()
         Dim Odpověď As String = ""
 
         tssl_Port.Maximum = 6
@@ -71,9 +72,9 @@ Partial Public Class Form_S_Config
 
 #End Region
 
-#Region "6V OUTPU"
+#Region "Tlačítko"
 
-    Public Sub Konfig_Load_12()
+    Public Sub Konfig_Load_Tlačítko()
         Probíhá_čtení_konfigurace = True
 
         tssl_Port.Maximum = 1
@@ -84,7 +85,7 @@ Partial Public Class Form_S_Config
         Probíhá_čtení_konfigurace = False
     End Sub
 
-    Public Sub Konfig_Save_12()
+    Public Sub Konfig_Save_Tlačítko()
         Dim Odpověď As String = ""
 
         tssl_Port.Maximum = 2
@@ -98,7 +99,7 @@ Partial Public Class Form_S_Config
 
 #End Region
 
-#Region "QUARZ 22C VENTICLE SENSOR"
+#Region "Klávesy"
 
     Private Sub Form_S_Config_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' These Static flags keep their values between key presses. Ctrl+F7 and Ctrl+F8 must both
@@ -233,9 +234,9 @@ Partial Public Class Form_S_Config
 
 #End Region
 
-#Region "QUARZ 22C KOROVÁNÍ CITLIVOSTI"
+#Region "Korekce citlivosti"
 
-    Public Sub Konfig_Load_13()
+    Public Sub Konfig_Load_Korekce_citlivosti()
         Dim Korekce_citl_L As String = ""
         Dim Korekce_citl_H As String = ""
 
@@ -253,7 +254,7 @@ Partial Public Class Form_S_Config
         Probíhá_čtení_konfigurace = False
     End Sub
 
-    Public Sub Konfig_Save_13()
+    Public Sub Konfig_Save_Korekce_citlivosti()
         Dim Odpověď As String = ""
 
         tssl_Port.Maximum = 3
@@ -276,9 +277,9 @@ Partial Public Class Form_S_Config
 
 #End Region
 
-#Region "QUARZ 22C NULOVACÍ OFSET"
+#Region "Nulovací ofset"
 
-    Public Sub Konfig_Load_14()
+    Public Sub Konfig_Load_Nulovací_ofset()
         Probíhá_čtení_konfigurace = True
 
         tssl_Port.Maximum = 1
@@ -290,7 +291,7 @@ Partial Public Class Form_S_Config
         Probíhá_čtení_konfigurace = False
     End Sub
 
-    Public Sub Konfig_Save_14()
+    Public Sub Konfig_Save_Nulovací_ofset()
         Dim Odpověď As String = ""
 
         tssl_Port.Maximum = 2
@@ -306,9 +307,9 @@ Partial Public Class Form_S_Config
 
 #End Region
 
-#Region "QUARZ 22C SENSOR POSITION (Mounting)"
+#Region "Osazení snímače"
 
-    Public Sub Konfig_Load_15()
+    Public Sub Konfig_Load_HW_osazení()
         Probíhá_čtení_konfigurace = True
 
         tssl_Port.Maximum = 1
@@ -319,7 +320,7 @@ Partial Public Class Form_S_Config
         Probíhá_čtení_konfigurace = False
     End Sub
 
-    Public Sub Konfig_Save_15()
+    Public Sub Konfig_Save_HW_osazení()
         Dim Odpověď As String = ""
 
         tssl_Port.Maximum = 3
@@ -337,9 +338,9 @@ Partial Public Class Form_S_Config
 
 #End Region
 
-#Region " IDENTITY VERSION "
+#Region "Typové označení"
 
-    Public Sub Konfig_Load_16()
+    Public Sub Konfig_Load_Typ()
         Dim Verze_H As String = ""
         Dim Verze_M As String = ""
 
@@ -349,7 +350,7 @@ Partial Public Class Form_S_Config
 
         tssl_Port.PerformStep()
         ' The registers are read from A3 down to A0 and appended in that order. Offset 0 of
-        ' uc_Typ.Nastavení is therefore A3, which matches Konfig_Save_16.
+        ' uc_Typ.Nastavení is therefore A3, which matches Konfig_Save_Typ.
         Data_Debug(">**RA3", Verze_M)
         tssl_Port.PerformStep()
         Data_Debug(">**RA2", Verze_H)
@@ -366,7 +367,7 @@ Partial Public Class Form_S_Config
         Probíhá_čtení_konfigurace = False
     End Sub
 
-    Public Sub Konfig_Save_16()
+    Public Sub Konfig_Save_Typ()
         Dim Odpověď As String = ""
 
         tssl_Port.Maximum = 6
@@ -395,7 +396,7 @@ Partial Public Class Form_S_Config
 
 #End Region
 
-#Region "QUARZ 22C LIMITS"
+#Region "Struktury a limity rozsahu"
 
     Public Structure Str_Smart_Info
         Public Tvz As Single
@@ -552,7 +553,7 @@ Partial Public Class Form_S_Config
         USB = 2
     End Enum
 
-    Public Sub Konfig_Load_17()
+    Public Sub Konfig_Load_Limity()
         Dim Limit As String = ""
         Dim Temp_Limit As String = ""
 
@@ -620,7 +621,7 @@ Partial Public Class Form_S_Config
                 Limit &= Temp_Limit
 
                 ' Limit holds R60, R62, R61, R5B, R5D, R5C in that order (48 hex digits).
-                ' Konfig_Save_17 writes them back in the same order from offsets 0 to 40.
+                ' Konfig_Save_Limity writes them back in the same order from offsets 0 to 40.
                 Me.uc_Limity.Nastavení = Limit
                 Me.uc_Limity.Jednotka_název = tssl_Jednotka.Text
 
@@ -631,7 +632,7 @@ Partial Public Class Form_S_Config
         Probíhá_čtení_konfigurace = False
     End Sub
 
-    Public Sub Konfig_Save_17()
+    Public Sub Konfig_Save_Limity()
         Select Case Model
             Case Typ.Snímač
                 Dim Odpověď As String = ""
@@ -726,7 +727,7 @@ Partial Public Class Form_S_Config
 #End Region
 
 
-#Region "Úvodní proceduřy"
+#Region "Úvodní procedury"
 
     Private Sub Timer_Startup_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer_Startup.Tick
         ' Timer, který zajistí načítání parametrů po zobrazení formuláře

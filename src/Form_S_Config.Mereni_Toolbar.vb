@@ -129,7 +129,7 @@ Partial Public Class Form_S_Config
         End Try
     End Sub
 
-    Private Sub Konfig_Load_1()
+    Private Sub Konfig_Load_Displej()
         ' The flag stays set until after DoEvents, so events queued while the control is being
         ' filled are handled while it is still set.
         Probíhá_čtení_konfigurace = True
@@ -144,7 +144,7 @@ Partial Public Class Form_S_Config
         Application.DoEvents()
         Probíhá_čtení_konfigurace = False
     End Sub
-    Private Sub Konfig_Save_1()
+    Private Sub Konfig_Save_Displej()
         tssl_Port.Maximum = 2
         tssl_Port.PerformStep()
         ' The panel's settings string is appended directly after the command code.
@@ -360,7 +360,8 @@ Partial Public Class Form_S_Config
         If Not Busy_Flag Then
             Panel_Hide()
             ' The analog button opens the output panel for Snímač and the input panel for the
-            ' display unit (Zobrazovač). The load then runs Konfig_Load_3 or Konfig_Load_8 respectively.
+            ' display unit (Zobrazovač). The load then runs Konfig_Load_Analogový_výstup or
+            ' Konfig_Load_Analogový_vstup respectively.
             Select Case Model
                 Case Typ.Snímač
                     Panel_Analogový_výstup.Show()
@@ -466,35 +467,35 @@ Partial Public Class Form_S_Config
             ' The order of this chain decides which panel wins if more than one is visible. The
             ' load handler uses the same order.
             If Panel_Displej.Visible Then
-                Konfig_Save_1()
+                Konfig_Save_Displej()
             ElseIf Panel_Dvoustavové_výstupy.Visible Then
-                Konfig_Save_2()
+                Konfig_Save_Dvoustavové_výstupy()
             ElseIf Panel_Analogový_výstup.Visible Then
-                Konfig_Save_3()
+                Konfig_Save_Analogový_výstup()
             ElseIf Panel_Filtr.Visible Then
-                Konfig_Save_4()
+                Konfig_Save_Filtr()
             ElseIf Panel_Datalogger_Cfg.Visible Then
-                Konfig_Save_5()
+                Konfig_Save_Datalogger_Cfg()
             ElseIf Panel_Ventil.Visible Then
-                Konfig_Save_6()
+                Konfig_Save_Ventil()
             ElseIf Panel_Analogový_vstup.Visible Then
-                Konfig_Save_8()
+                Konfig_Save_Analogový_vstup()
             ElseIf Panel_Jednotka.Visible Then
-                Konfig_Save_9()
+                Konfig_Save_Jednotka()
             ElseIf Panel_Digitální_výstup.Visible Then
-                Konfig_Save_10()
+                Konfig_Save_Digitální_výstup()
             ElseIf Panel_Tlačítko.Visible Then
-                Konfig_Save_12()
+                Konfig_Save_Tlačítko()
             ElseIf Panel_Korekce_citlivosti.Visible Then
-                Konfig_Save_13()
+                Konfig_Save_Korekce_citlivosti()
             ElseIf Panel_Nulovací_ofset.Visible Then
-                Konfig_Save_14()
+                Konfig_Save_Nulovací_ofset()
             ElseIf Panel_HW_osazení.Visible Then
-                Konfig_Save_15()
+                Konfig_Save_HW_osazení()
             ElseIf Panel_Typ.Visible Then
-                Konfig_Save_16()
+                Konfig_Save_Typ()
             ElseIf Panel_Limity.Visible Then
-                Konfig_Save_17()
+                Konfig_Save_Limity()
             End If
             ' This runs after every save, even when no panel matched.
             Sensor_Reset()
@@ -526,35 +527,35 @@ Partial Public Class Form_S_Config
             End If
 
             If Panel_Displej.Visible Then
-                Konfig_Load_1()
+                Konfig_Load_Displej()
             ElseIf Panel_Dvoustavové_výstupy.Visible Then
-                Konfig_Load_2()
+                Konfig_Load_Dvoustavové_výstupy()
             ElseIf Panel_Analogový_výstup.Visible Then
-                Konfig_Load_3()
+                Konfig_Load_Analogový_výstup()
             ElseIf Panel_Filtr.Visible Then
-                Konfig_Load_4()
+                Konfig_Load_Filtr()
             ElseIf Panel_Datalogger_Cfg.Visible Then
-                Konfig_Load_5()
+                Konfig_Load_Datalogger_Cfg()
             ElseIf Panel_Ventil.Visible Then
-                Konfig_Load_6()
+                Konfig_Load_Ventil()
             ElseIf Panel_Analogový_vstup.Visible Then
-                Konfig_Load_8()
+                Konfig_Load_Analogový_vstup()
             ElseIf Panel_Jednotka.Visible Then
-                Konfig_Load_9()
+                Konfig_Load_Jednotka()
             ElseIf Panel_Digitální_výstup.Visible Then
-                Konfig_Load_10()
+                Konfig_Load_Digitální_výstup()
             ElseIf Panel_Tlačítko.Visible Then
-                Konfig_Load_12()
+                Konfig_Load_Tlačítko()
             ElseIf Panel_Korekce_citlivosti.Visible Then
-                Konfig_Load_13()
+                Konfig_Load_Korekce_citlivosti()
             ElseIf Panel_Nulovací_ofset.Visible Then
-                Konfig_Load_14()
+                Konfig_Load_Nulovací_ofset()
             ElseIf Panel_HW_osazení.Visible Then
-                Konfig_Load_15()
+                Konfig_Load_HW_osazení()
             ElseIf Panel_Typ.Visible Then
-                Konfig_Load_16()
+                Konfig_Load_Typ()
             ElseIf Panel_Limity.Visible Then
-                Konfig_Load_17()
+                Konfig_Load_Limity()
             End If
             tsb_Konfig_Save.Enabled = False
             Me.Cursor = Cursors.Default

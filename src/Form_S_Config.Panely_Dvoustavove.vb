@@ -77,7 +77,7 @@ Partial Public Class Form_S_Config
     ''' Reads the 32 words of two-state output memory, from address 159 down to 128, then redraws
     ''' the four output controls from them.
     ''' </summary>
-    Private Sub Konfig_Load_2()
+    Private Sub Konfig_Load_Dvoustavové_výstupy()
         ' There are 32 read steps, so the maximum is 31 and the last step clamps at it.
         tssl_Port.Maximum = 31
         addr = 159
@@ -99,14 +99,14 @@ Partial Public Class Form_S_Config
     ''' Writes the word pairs from Str_2stv_b(1..32) to descending addresses from 159. Pairs that
     ''' are not in use are skipped, so the used pairs end up packed with no gaps.
     ''' </summary>
-    Private Sub Konfig_Save_2() 'Ukládání konfigurace áèkových pamìtí 
+    Private Sub Konfig_Save_Dvoustavové_výstupy() 'Ukládání konfigurace áèkových pamìtí 
         ' Starts as a success, so an output with no points in use still gets its end word.
         Dim chyba As String = "!"
         tssl_Port.Maximum = 15
         addr = 159
 
         ' n takes the values 1, 3, ..., 31, which is 16 pairs with one progress step each.
-        ' Str_2stv_b(1..8) are the LED points filled by L1_Update.
+        ' Str_2stv_b(1..8) are the LED points filled by LED_Update.
         For n As Int16 = 1 To 32 Step 2
             tssl_Port.PerformStep()
             ' A first word of "FFFFFFFF" marks an unused point, and no address is spent on it.
@@ -195,7 +195,7 @@ Partial Public Class Form_S_Config
                         n = n + 2
                         B_výstup_LED.B_vystup(Startovní_úroveň(0), Hrana(0, 3), CrNumStrHex2toNum(Str_2stv(n - 2)), CrNumStrHex2toNum(Str_2stv(n - 1)), 4)
                     Else
-                        ' Slots after the last point are cleared with edge 0, which L1_Update
+                        ' Slots after the last point are cleared with edge 0, which LED_Update
                         ' reads as "not in use".
                         B_výstup_LED.B_vystup(False, 0, 0, 0, 4)
                         Hrana(0, 3) = 0
@@ -437,11 +437,11 @@ Partial Public Class Form_S_Config
             B_výstup_E_bin.B_vystup(False, 0, 0, 0, 4)
         End If
 
-        ' Each Lx_Update rebuilds its slots of Str_2stv_b from the controls just filled in.
-        L4_Update()
-        L3_Update()
-        L2_Update()
-        L1_Update()
+        ' Each of these updates rebuilds its slots of Str_2stv_b from the controls just filled in.
+        E_bin_Update()
+        Relé_Update()
+        TOC_Update()
+        LED_Update()
     End Sub
 
     ''' <summary>
@@ -470,7 +470,7 @@ Partial Public Class Form_S_Config
     ''' Encodes the LED points back into Str_2stv_b(1..8) in the same layout that
     ''' Dstv_Control_Update decodes. An unused point becomes an "FFFFFFFF" pair.
     ''' </summary>
-    Public Sub L1_Update() Handles B_výstup_LED.Zmena, B_výstup_TOC.Zmena, B_výstup_Relé.Zmena, B_výstup_E_bin.Zmena
+    Public Sub LED_Update() Handles B_výstup_LED.Zmena, B_výstup_TOC.Zmena, B_výstup_Relé.Zmena, B_výstup_E_bin.Zmena
         'LED na pøední desce 
         If B_výstup_LED.Hrana(0) <> 0 Then
             ' The first word is edge bit (edge 1 gives 0, edge 2 gives 1), then start level, then

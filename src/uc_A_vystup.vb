@@ -558,20 +558,20 @@ Public Class uc_A_výstup
                 Dim q_novy As Single = Form_S_Config.Jednotka.q
                 ' tv is Smart_Info.Tvz divided by 1000; Ki is scaled by tv and Kd by 1/tv.
                 Dim tv As Single = Form_S_Config.Smart_Info.Tvz / 1000
-                Dim kp_pom, kd_pom As Single
+                Dim kp_pom, kp_pom_2 As Single
                 Dim ret_val As String
                 Dim Eout_max_1, Eout_max_2 As Single
-                ' Kp becomes DAC counts per base input unit at T1 (kp_pom) and T2 (kd_pom), and X0
+                ' Kp becomes DAC counts per base input unit at T1 (kp_pom) and T2 (kp_pom_2), and X0
                 ' a DAC offset at each. e_pid..h_pid interpolate these linearly in temperature, so
-                ' e_pid·T1+f_pid = kp_pom and e_pid·T2+f_pid = kd_pom. T1 must differ from T2, and
+                ' e_pid·T1+f_pid = kp_pom and e_pid·T2+f_pid = kp_pom_2. T1 must differ from T2, and
                 ' Emax from Emin.
                 kp_pom = Convert.ToSingle(nud_Kp.Value) * k_novy * (DACmaxT1 - DACminT1) / (Emax - Emin)
-                kd_pom = Convert.ToSingle(nud_Kp.Value) * k_novy * (DACmaxT2 - DACminT2) / (Emax - Emin)
+                kp_pom_2 = Convert.ToSingle(nud_Kp.Value) * k_novy * (DACmaxT2 - DACminT2) / (Emax - Emin)
                 Eout_max_1 = (Convert.ToSingle(nud_X0.Value) - Emin) * (DACmaxT1 - DACminT1) / (Emax - Emin)
                 Eout_max_2 = (Convert.ToSingle(nud_X0.Value) - Emin) * (DACmaxT2 - DACminT2) / (Emax - Emin)
 
-                e_pid = ((kp_pom - kd_pom) / (T1 - T2))
-                f_pid = ((T1 * kd_pom) - (T2 * kp_pom)) / (T1 - T2)
+                e_pid = ((kp_pom - kp_pom_2) / (T1 - T2))
+                f_pid = ((T1 * kp_pom_2) - (T2 * kp_pom)) / (T1 - T2)
                 g_pid = ((Eout_max_1 - Eout_max_2) / (T1 - T2))
                 h_pid = ((T1 * Eout_max_2 - T2 * Eout_max_1)) / (T1 - T2)
 

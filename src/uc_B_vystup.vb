@@ -174,7 +174,7 @@ Public Class uc_B_výstup
         End If
     End Sub
 
-    Private Sub NumericUpDown_Hrana_1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nud_Hrana_1.ValueChanged, nud_Hrana_2.ValueChanged, nud_Hrana_3.ValueChanged, nud_Hrana_4.ValueChanged, nud_Hystereze_1.ValueChanged, nud_Hystereze_2.ValueChanged, nud_Hystereze_3.ValueChanged, nud_Hystereze_4.ValueChanged
+    Private Sub NumericUpDown_Hrana_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nud_Hrana_1.ValueChanged, nud_Hrana_2.ValueChanged, nud_Hrana_3.ValueChanged, nud_Hrana_4.ValueChanged, nud_Hystereze_1.ValueChanged, nud_Hystereze_2.ValueChanged, nud_Hystereze_3.ValueChanged, nud_Hystereze_4.ValueChanged
         Try
             ' Clears the LightPink mark left by Nud_Set once the user edits the field. Any failure
             ' here is ignored so the values are still stored.

@@ -25,8 +25,8 @@ Public Class uc_Odezva
             ' Only a 24-character value is used; any other length leaves the curve unchanged and
             ' does not redraw.
             If Value.Length = 6 * 4 Then
-                Dim _Typ_Odezvy As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(0, 8), 2)
-                Dim _Faktor_Časového_Omezení As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(40, 8), 2)
+                Dim Režim As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(0, 8), 2)
+                Dim Perioda As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(40, 8), 2)
                 Dim _Konstanta_Proporcionální As Single = LanriZa.CrNumStrHex3toNum(Value.Substring(16, 8))
                 Dim _Dělička_Konstanty_Integrační As Byte = Convert.ToByte(Value.Substring(8, 1), 16)
                 ' One hex digit (0 to 15) sets the start delay, e.g. 3 gives 10 * 8 = 80.
@@ -39,50 +39,50 @@ Public Class uc_Odezva
                 End If
 
                 If LanriZa.Firmware_Od_Verze("S 8.00") Then
-                    Select Case _Typ_Odezvy
+                    Select Case Režim
                         Case 0, 1, 4, 5, 8 To 14
                             'je krok 187 * 10 ms
-                            dx = 1 * _Faktor_Časového_Omezení * 187 / 255
+                            dx = 1 * Perioda * 187 / 255
                         Case 2, 3, 6, 7, 15 To 29
-                            dx = 4 * _Faktor_Časového_Omezení * 187 / 255
+                            dx = 4 * Perioda * 187 / 255
                         Case 30 To 33
-                            dx = 8 * _Faktor_Časového_Omezení * 187 / 255
+                            dx = 8 * Perioda * 187 / 255
                         Case 34 To 36
-                            dx = 6 * _Faktor_Časového_Omezení * 187 / 255
+                            dx = 6 * Perioda * 187 / 255
                         Case Else
-                            dx = 4 * _Faktor_Časového_Omezení * 187 / 255
+                            dx = 4 * Perioda * 187 / 255
                     End Select
                 Else
-                    Dim _Každý_Cyklus As Boolean = Convert.ToBoolean(Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(8, 1)))
+                    Dim Automaticky As Boolean = Convert.ToBoolean(Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(8, 1)))
                     Dim _Omezená_Odezva As Boolean = Convert.ToBoolean(Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(24, 1)))
-                    Dim _Je_Nelineární_Kompozice_A As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(25, 1))
-                    Dim _Je_Nelineární_Kompozice_B As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(26, 1))
+                    Dim Rozsah_1 As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(25, 1))
+                    Dim Rozsah_2 As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(26, 1))
 
-                    Select Case _Je_Nelineární_Kompozice_A
+                    Select Case Rozsah_1
                         Case 0 'R_neživá
                             'krok je 10 ms
-                            dx = 2 * _Faktor_Časového_Omezení * 187 / 255
+                            dx = 2 * Perioda * 187 / 255
                         Case 1
-                            Select Case _Je_Nelineární_Kompozice_A + _Je_Nelineární_Kompozice_B
+                            Select Case Rozsah_1 + Rozsah_2
                                 Case 0 'P Lineární
                                     'krok je 187 * 10 ms
-                                    dx = 1 * _Faktor_Časového_Omezení * 187 / 255
+                                    dx = 1 * Perioda * 187 / 255
 
                                 Case 1 'PD H1
-                                    dx = 4 * _Faktor_Časového_Omezení * 187 / 255
+                                    dx = 4 * Perioda * 187 / 255
                                 Case 2 'PP
-                                    dx = 6 * _Faktor_Časového_Omezení * 187 / 255
+                                    dx = 6 * Perioda * 187 / 255
                             End Select
 
 
                     End Select
 
-                    Select Case _Každý_Cyklus
+                    Select Case Automaticky
                         Case False
-                            ' The delay grows by one step, then the step width becomes type *
+                            ' The delay grows by one step, then the step width becomes Režim *
                             ' 1000.
                             dx0 = dx0 + dx
-                            dx = _Typ_Odezvy * 1000
+                            dx = Režim * 1000
                         Case _Faktor_Napěťového_Omezení
 
                     End Select
@@ -94,7 +94,7 @@ Public Class uc_Odezva
         End Set
     End Property
 
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nud_časová_osa.ValueChanged
+    Private Sub nud_časová_osa_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nud_časová_osa.ValueChanged
         Překresli_Graf()
     End Sub
     Overloads Sub Překresli_Graf()
