@@ -38,7 +38,7 @@ Partial Public Class Form_S_Config
         ' (22h) takes offset 0 and addr 19 (13h) takes offset 120. Hex gives two digits for every
         ' address used here.
         For addr = 34 To 19 Step -1
-            Data_Debug(">**W" & Hex(addr).ToString & dataline1.Substring((34 - addr) * 8, 8), msg)
+            Data_Debug(">**W" & Hex(addr) & dataline1.Substring((34 - addr) * 8, 8), msg)
             tssl_Port.PerformStep()
             If msg <> "!" Then Debug.Print("chyba při zápisu konfigurace") : Exit Sub
         Next
@@ -56,7 +56,7 @@ Partial Public Class Form_S_Config
         ' This uses the same layout as the loop above, for the PID block: addr 194 (C2h) takes
         ' offset 0 and addr 179 (B3h) takes offset 120.
         For addr = 194 To 179 Step -1
-            Data_Debug(">**W" & Hex(addr).ToString & dataline2.Substring((194 - addr) * 8, 8), msg)
+            Data_Debug(">**W" & Hex(addr) & dataline2.Substring((194 - addr) * 8, 8), msg)
             tssl_Port.PerformStep()
             If msg <> "!" Then Debug.Print("chyba při zápisu konfigurace") : Exit Sub
         Next
@@ -69,7 +69,7 @@ Partial Public Class Form_S_Config
         ' slices starting at offset 33. So Nastavení_PID must hold at least 73 characters. addr
         ' 215 (D7h) takes offset 0.
         For addr = 215 To 196 Step -1
-            Data_Debug(">**W" & Hex(addr).ToString & dataline.Substring((215 - addr) * 8, 8), msg)
+            Data_Debug(">**W" & Hex(addr) & dataline.Substring((215 - addr) * 8, 8), msg)
             tssl_Port.PerformStep()
             If msg <> "!" Then Debug.Print("chyba při zápisu konfigurace") : Exit Sub
         Next
@@ -659,7 +659,7 @@ Partial Public Class Form_S_Config
             ' joined log.
             dataline = dataline.Replace(vbCr, "")
 
-            Datalogger_String = CStr(LanriZa.ProcessData(dataline))
+            Datalogger_String = LanriZa.ProcessData(dataline)
             Debug.Print("=> " & Datalogger_String)
             ' An empty result disables saving, so the save button is only usable after a download
             ' that produced data.

@@ -153,13 +153,13 @@ Partial Public Class Form_S_Config
         ' 75 equals the PerformStep calls below: 12 for F, 11 each for G, H1 and H2, 2 for R24 and
         ' RC3, and 7 for each of the four PID blocks. Change it whenever a read is added or
         ' removed.
-        tssl_Port.Maximum() = 75
+        tssl_Port.Maximum = 75
         R = ""
         str1 = "" : str2 = ""
         ' Registers are read from the highest address down, so each string begins with the top
         ' register of its group.
         For addr = 55 To 52 Step -1 '$R37 to $R34 - 4 byte - TOC
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
@@ -169,7 +169,7 @@ Partial Public Class Form_S_Config
         str1 &= str2
         tssl_Port.PerformStep()
         For addr = 34 To 31 Step -1 '$R22 to $R1F - 4 byte - Relé
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
@@ -183,19 +183,19 @@ Partial Public Class Form_S_Config
         str1 &= R
         tssl_Port.PerformStep()
         uc_A_výstup_F.Init = str1
-        ' F also stays unselectable while Nastaveni(0) is True.
-        rb_F.Enabled = uc_A_výstup_F.Enabled And Not (Nastaveni(0))
+        ' F also stays unselectable while Nastaveni(BoolTag.Bin) is True.
+        rb_F.Enabled = uc_A_výstup_F.Enabled And Not Nastaveni(BoolTag.Bin)
         uc_A_výstup_F.Jednotka = tssl_Jednotka.Text
         str1 = ""
         For addr = 51 To 48 Step -1 '$R33 to $R30 - 4 byte - E-binary & alarm, Konfig
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
         ' There is no PerformStep here, because R23 was counted once when it was read.
         str1 &= str2
         For addr = 30 To 27 Step -1 '$R1E to $R1B - 4 byte - El. výstup +
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
@@ -213,13 +213,13 @@ Partial Public Class Form_S_Config
         uc_A_výstup_G.Jednotka = tssl_Jednotka.Text
         str1 = ""
         For addr = 47 To 44 Step -1 '$R2F to $R2C - 4 byte - E-binary & alarm, Konfig
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
         str1 &= str2
         For addr = 26 To 23 Step -1 '$R1A to $R17 - 4 byte - El. výstup +
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
@@ -237,13 +237,13 @@ Partial Public Class Form_S_Config
         uc_A_výstup_H1.Jednotka = tssl_Jednotka.Text
         str1 = ""
         For addr = 43 To 40 Step -1 '$R2B to $R28 - 4 byte - E-binary & alarm, Konfig
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
         str1 &= str2
         For addr = 22 To 19 Step -1 '$R16 to $R13 - 4 byte - El. výstup +
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
@@ -266,7 +266,7 @@ Partial Public Class Form_S_Config
         str1 = str2
         tssl_Port.PerformStep()
         For addr = 194 To 191 Step -1 '$RC2 to $RBF - 4 byte - PID nastavení
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
@@ -282,7 +282,7 @@ Partial Public Class Form_S_Config
         uc_A_výstup_F.Nastavení_PID = str1
         str1 = str2
         For addr = 190 To 187 Step -1 '$RBE to $RBB - 4 byte - PID nastavení
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
@@ -298,7 +298,7 @@ Partial Public Class Form_S_Config
         uc_A_výstup_G.Nastavení_PID = str1
         str1 = str2
         For addr = 186 To 183 Step -1 '$RBA to $RB7 - 4 byte - PID nastavení
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next
@@ -314,7 +314,7 @@ Partial Public Class Form_S_Config
         uc_A_výstup_H1.Nastavení_PID = str1
         str1 = str2
         For addr = 182 To 179 Step -1 '$RB6 to $RB3 - 4 byte - PID nastavení
-            Data_Debug(">**R" & Hex(addr).ToString, R)
+            Data_Debug(">**R" & Hex(addr), R)
             str1 &= R
             tssl_Port.PerformStep()
         Next

@@ -3,8 +3,6 @@ Partial Public Class Form_S_Config
 
 #Region " USB přenos "
 
-    ' == Vykreslování dat ==
-
     Sub USB_Data(ByVal SendString As String, ByRef ReplyString As String, ByVal Delay As Prodleva)
         Dim rep_bytes As Integer
         Dim Bytes_Written As Integer
@@ -16,7 +14,7 @@ Partial Public Class Form_S_Config
             ReplyString = ""
 
             FT_Status = FT_Write_String(FT_Handle, SendString, Len(SendString), Bytes_Written)
-            If FT_Status <> 0 Then
+            If FT_Status <> FT_OK Then
                 USB_Busy = False
                 Exit Sub
             End If
@@ -31,7 +29,7 @@ Partial Public Class Form_S_Config
             End Select
 
             FT_Status = FT_GetQueueStatus(FT_Handle, FT_RxQ_Bytes)
-            If FT_Status <> 0 Then
+            If FT_Status <> FT_OK Then
                 USB_Busy = False
                 Exit Sub
             End If
@@ -39,7 +37,7 @@ Partial Public Class Form_S_Config
             ' along with any spaces at the ends of the reply.
             Reply_Buffer = Space(FT_RxQ_Bytes + 1)
             FT_Status = FT_Read_String(FT_Handle, Reply_Buffer, FT_RxQ_Bytes, rep_bytes)
-            If FT_Status <> 0 Then
+            If FT_Status <> FT_OK Then
                 USB_Busy = False
                 Exit Sub
             End If
@@ -64,7 +62,7 @@ Partial Public Class Form_S_Config
         Do
             ' Only COM1 to COM12 have buttons, and each is enabled only if its port opened during
             ' SerialPortSetup. Higher ports are listed but cannot be chosen.
-            Tlačítko_portu(x).Enabled() = ListBox2.Items.Contains("COM" & x.ToString)
+            Tlačítko_portu(x).Enabled = ListBox2.Items.Contains("COM" & x.ToString)
             x += 1
         Loop Until x >= 13
     End Sub
@@ -110,7 +108,7 @@ Partial Public Class Form_S_Config
         ' The last checked button among 1 to 12 sets Vybraný_port; if none is checked, the
         ' previous port name is kept.
         For i = 1 To 12
-            If CBool(CallByName(Tlačítko_portu(i), "Checked", CallType.Get)) Then Vybraný_port = "COM" & i.ToString
+            If Tlačítko_portu(i).Checked Then Vybraný_port = "COM" & i.ToString
         Next
     End Sub
 
@@ -201,10 +199,10 @@ Partial Public Class Form_S_Config
         End If
 
         For iPort = 1 To 12
-            If CBool(CallByName(Tlačítko_portu(iPort), "Enabled", CallType.Get)) = True Then
+            If Tlačítko_portu(iPort).Enabled Then
                 ' Setting Checked raises RadioButton_CheckedChanged, which updates Vybraný_port
                 ' before the label and connect below use it.
-                CallByName(Tlačítko_portu(iPort), "Checked", CallType.Set, True)
+                Tlačítko_portu(iPort).Checked = True
                 tssl_Port.Text = My.Resources.str_testuji_port & Vybraný_port
                 Application.DoEvents()
 
@@ -218,7 +216,7 @@ Partial Public Class Form_S_Config
                 If ListBox4.Items.Count > 0 Then
 
                     If ListBox4.Items(ListBox4.Items.Count - 1) = My.Resources.str_snimac_ok Then
-                        Debug.Print("snímač detekován " & Vybraný_port.ToString)
+                        Debug.Print("snímač detekován " & Vybraný_port)
 
                         ' Firmware must be read before Button_Jednotka_tlaku_Click, which branches
                         ' on its first four characters. Sensor_Info sets Model, which picks the
@@ -556,7 +554,7 @@ Partial Public Class Form_S_Config
         End If
         ' Clears the value column so the previous pressure text does not stay under the new one.
         e.Graphics.FillRectangle(Brushes.LightBlue, 345, 1, 50, 211)
-        e.Graphics.DrawString(Tlak.ToString("0.00"), aFont, Brushes.Black, 345, aPoint(300).Y + 0)
+        e.Graphics.DrawString(Tlak.ToString("0.00"), aFont, Brushes.Black, 345, aPoint(300).Y)
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
@@ -585,6 +583,6 @@ Partial Public Class Form_S_Config
 
     Private Sub ts_nud_Interval_ValueChanged() Handles ts_nud_Interval.ValueChanged
         ' Timer.Interval must be greater than zero, or it throws.
-        Timer2.Interval = (ts_nud_Interval.Value)
+        Timer2.Interval = ts_nud_Interval.Value
     End Sub
 End Class

@@ -47,9 +47,9 @@ Partial Public Class Form_S_Config
         ' their new values.
         If Odpověď <> "!" Then Exit Sub
 
-        ' Nastaveni(0) takes bit 9 of the 32-bit binary form of R24. It is updated only after the
-        ' device has accepted the R24 write.
-        Nastaveni(0) = Convert.ToBoolean(Convert.ToByte((LanriZa.StrHextoStrBin(Me.uc_D_výstup.Nastavení.Substring(0, 8)).Substring(9, 1))))
+        ' Nastaveni(BoolTag.Bin) takes bit 9 of the 32-bit binary form of R24. It is updated only
+        ' after the device has accepted the R24 write.
+        Nastaveni(BoolTag.Bin) = Convert.ToBoolean(Convert.ToByte(LanriZa.StrHextoStrBin(Me.uc_D_výstup.Nastavení.Substring(0, 8)).Substring(9, 1)))
 
         tssl_Port.PerformStep()
         Data_Debug(">**W6E" & Me.uc_D_výstup.Nastavení.Substring(8, 8), Odpověď)
@@ -421,7 +421,6 @@ Partial Public Class Form_S_Config
             Dim Režim As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Konfig).Substring(0, 8), 2)
             Dim Perioda As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Konfig).Substring(40, 8), 2)
             Dim Automaticky As Boolean
-            Dim Filtr As Boolean
             Dim Rozsah_1 As Byte
             Dim Rozsah_2 As Byte
 
@@ -446,7 +445,6 @@ Partial Public Class Form_S_Config
                 ' Before "S 8.00" the multiplier comes from single bits: bit 8 is the automatic
                 ' flag, and bits 25 and 26 select the range.
                 Automaticky = Convert.ToBoolean(Convert.ToByte(LanriZa.StrHextoStrBin(Konfig).Substring(8, 1)))
-                Filtr = Convert.ToBoolean(Convert.ToByte(LanriZa.StrHextoStrBin(Konfig).Substring(24, 1)))
                 Rozsah_1 = Convert.ToByte(LanriZa.StrHextoStrBin(Konfig).Substring(25, 1))
                 Rozsah_2 = Convert.ToByte(LanriZa.StrHextoStrBin(Konfig).Substring(26, 1))
 

@@ -1,8 +1,8 @@
 Partial Class Form_S_Config
     Inherits System.Windows.Forms.Form
 
-    'UPOZORN?NÍ: následující procedura je pot?ebná pro Návrháø formuláø Windows
-    'Dá se upravit pomocí Návrháøe formuláø Windows.  
+    'UPOZORNĚNÍ: následující procedura je potřebná pro Návrhář formulář Windows
+    'Dá se upravit pomocí Návrháře formulář Windows.  
     'Neupravujte ji pomocí editoru zdrojového kódu.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()

@@ -286,7 +286,7 @@ Partial Public Class Form_S_Config
         ' height.
         Panel_Analogový_výstup.SplitterDistance = ts_A_výstup.Height
 
-        Me.Size = New Size(My.Settings.FormSize)
+        Me.Size = My.Settings.FormSize
         ' This depends on the width set on the previous line.
         tssl_Dist.Width = Width - 508
     End Sub

@@ -7,7 +7,7 @@ Partial Public Class Form_S_Config
     ''' Hides every panel so that at most one is shown at a time. Panel_Uvod is hidden here but has
     ''' no VisibleChanged handler below.
     ''' </summary>
-    Private Sub Panel_Hide() 'Pøi poèáteèním nastavení formuláøe nastaví schování všech "Panel" do Panel_Main, který je nejspodìjší a celé je skryje.
+    Private Sub Panel_Hide() 'Při počátečním nastavení formuláře nastaví schování všech "Panel" do Panel_Main, který je nejspodější a celé je skryje.
         Panel_COM_Port.Hide()
         Panel_Help.Hide()
         Panel_Datalogger.Hide()
@@ -84,11 +84,11 @@ Partial Public Class Form_S_Config
         ' The flag stays set through Dstv_Control_Update too, so the control redraw counts as part
         ' of the load.
         Probíhá_čtení_konfigurace = True
-        'Výpis pøíkazù pro ètení 
+        'Výpis příkazů pro čtení 
         For addr = 159 To 128 Step -1
             ' Hex gives two digits across this range, for example 159 gives "9F" and 128 gives
             ' "80".
-            Data_Debug(">**R" & Hex(addr).ToString, Str_2stv(160 - addr))
+            Data_Debug(">**R" & Hex(addr), Str_2stv(160 - addr))
             tssl_Port.PerformStep()
         Next
         Dstv_Control_Update()
@@ -99,7 +99,7 @@ Partial Public Class Form_S_Config
     ''' Writes the word pairs from Str_2stv_b(1..32) to descending addresses from 159. Pairs that
     ''' are not in use are skipped, so the used pairs end up packed with no gaps.
     ''' </summary>
-    Private Sub Konfig_Save_Dvoustavové_výstupy() 'Ukládání konfigurace áèkových pamìtí 
+    Private Sub Konfig_Save_Dvoustavové_výstupy() 'Ukládání konfigurace áčkových pamětí 
         ' Starts as a success, so an output with no points in use still gets its end word.
         Dim chyba As String = "!"
         tssl_Port.Maximum = 15
@@ -113,9 +113,9 @@ Partial Public Class Form_S_Config
             If Not Str_2stv_b(n).Equals("FFFFFFFF") Then
                 ' A reply of "!" counts as success. Any other reply stops the writing at the
                 ' current address, and no end word follows.
-                Data_Debug(">**W" & Hex(addr).ToString & Str_2stv_b(n), chyba) : If Not chyba = "!" Then Exit For   'Hodnoty od 0 do 19
+                Data_Debug(">**W" & Hex(addr) & Str_2stv_b(n), chyba) : If Not chyba = "!" Then Exit For   'Hodnoty od 0 do 19
                 addr = addr - 1
-                Data_Debug(">**W" & Hex(addr).ToString & Str_2stv_b(n + 1), chyba) : If Not chyba = "!" Then Exit For   'Hodnoty od 20 do 39
+                Data_Debug(">**W" & Hex(addr) & Str_2stv_b(n + 1), chyba) : If Not chyba = "!" Then Exit For   'Hodnoty od 20 do 39
                 addr = addr - 1
             End If
         Next
@@ -125,7 +125,7 @@ Partial Public Class Form_S_Config
         ' Example: 3 pairs fill 159 to 154, and the end word goes to 153. After a refused write
         ' nothing more is written and the error is reported.
         If addr > 127 And chyba = "!" Then
-            Data_Debug(">**W" & Hex(addr).ToString & "FFFFFFFF", chyba)
+            Data_Debug(">**W" & Hex(addr) & "FFFFFFFF", chyba)
         End If
         If Not chyba = "!" Then ListBox4.Items.Add("chyba komunikace")
         tssl_Port.Value = 15
@@ -471,7 +471,7 @@ Partial Public Class Form_S_Config
     ''' Dstv_Control_Update decodes. An unused point becomes an "FFFFFFFF" pair.
     ''' </summary>
     Public Sub LED_Update() Handles B_výstup_LED.Zmena, B_výstup_TOC.Zmena, B_výstup_Relé.Zmena, B_výstup_E_bin.Zmena
-        'LED na pøední desce 
+        'LED na přední desce 
         If B_výstup_LED.Hrana(0) <> 0 Then
             ' The first word is edge bit (edge 1 gives 0, edge 2 gives 1), then start level, then
             ' type 00001, then a 25-bit value. That makes 1 + 1 + 5 + 25 = 32 bits. The value is

@@ -54,7 +54,7 @@ Partial Public Class Form_S_Config
 
         ' A saved size other than 16, 24 or 32 leaves no menu item checked, but Tlačítka_Resize
         ' still runs.
-        Select Case CType(My.Settings.ButtonSize, System.Drawing.Size)
+        Select Case My.Settings.ButtonSize
             Case New System.Drawing.Size(16, 16)
                 tsmi_ico_16.Checked = True
             Case New System.Drawing.Size(24, 24)

@@ -133,7 +133,7 @@ Public Class LanriZa
         Return IEEEtoNum(Str_Xs)
     End Function
 
-    Public Shared Function ProcessData(ByVal Logger_String As String)
+    Public Shared Function ProcessData(ByVal Logger_String As String) As String
         Dim Single_Value As Short
         Dim Hex_Value As String = ""
         Dim Num_String As String = ""

@@ -29,9 +29,7 @@ Public Class uc_A_výstup
     Private f_pid As Single = 0
     Private g_pid As Single = 0
     Private h_pid As Single = 0
-    Private W, Kd, Ki As Single
-    Private Iawmax As Single = 0.0
-    Private Iawmin As Single = 0.0
+    Private Ki As Single
 
     'Události
     Event Zmena()

@@ -21,7 +21,6 @@ Public Class uc_Odezva
     End Sub
     WriteOnly Property Nastavení() As String
         Set(ByVal Value As String)
-            Dim _Faktor_Napěťového_Omezení As Boolean = True
             ' Only a 24-character value is used; any other length leaves the curve unchanged and
             ' does not redraw.
             If Value.Length = 6 * 4 Then
@@ -54,7 +53,6 @@ Public Class uc_Odezva
                     End Select
                 Else
                     Dim Automaticky As Boolean = Convert.ToBoolean(Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(8, 1)))
-                    Dim _Omezená_Odezva As Boolean = Convert.ToBoolean(Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(24, 1)))
                     Dim Rozsah_1 As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(25, 1))
                     Dim Rozsah_2 As Byte = Convert.ToByte(LanriZa.StrHextoStrBin(Value).Substring(26, 1))
 
@@ -83,7 +81,7 @@ Public Class uc_Odezva
                             ' 1000.
                             dx0 = dx0 + dx
                             dx = Režim * 1000
-                        Case _Faktor_Napěťového_Omezení
+                        Case True
 
                     End Select
                 End If
@@ -97,16 +95,12 @@ Public Class uc_Odezva
     Private Sub nud_časová_osa_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nud_časová_osa.ValueChanged
         Překresli_Graf()
     End Sub
-    Overloads Sub Překresli_Graf()
-        Dim Počet_Vzorků As Single
+    Sub Překresli_Graf()
         Try
-            Dim _i As Int16, t, y As Single
+            Dim _i As Int16
             For _i = 0 To 230
                 ' _i * Value / 100 is the time in ms: with 500 on the axis, _i = 100 is 500 ms,
                 ' which matches the middle label.
-                t = (_i * nud_časová_osa.Value / 100 - dx0) / dx + 1
-                y = 1 - (1 - K) ^ (t)
-
                 ' Staircase: the exponent is the whole number of steps after the delay, so K = 0.5
                 ' after 2 steps gives 1 - 0.25 = 0.75, which is 75 px above the baseline, at Y =
                 ' 35.

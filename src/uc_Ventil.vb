@@ -24,9 +24,9 @@ Public Class uc_Ventil
                 End If
                 ' Hours are in characters 2–3, minutes in 4–5, flush in 6–7, so "..020F0A" gives 2
                 ' h, 15 min, flush 10.
-                nud_hod.Value = CInt(Convert.ToByte(Value.Substring(2, 2), 16))
-                nud_min.Value = CInt(Convert.ToByte(Value.Substring(4, 2), 16))
-                nud_Q1.Value = CInt(Convert.ToByte(Value.Substring(6, 2), 16))
+                nud_hod.Value = Convert.ToByte(Value.Substring(2, 2), 16)
+                nud_min.Value = Convert.ToByte(Value.Substring(4, 2), 16)
+                nud_Q1.Value = Convert.ToByte(Value.Substring(6, 2), 16)
                 If nud_Q1.Value = 0 Then rb_Q1_no.Checked = True Else : rb_Q1_yes.Checked = True
             Else : rb_off.Checked = True
             End If
