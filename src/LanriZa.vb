@@ -8,8 +8,8 @@ Public Class LanriZa
             Dim E = CLng(Floor(Xlog2))
             ' The Single logarithm rounds up just below a power of two (1023.9999 gives 10).
             If Abs(X) < Pow(2, E) Then E = E - 1
-            Dim My As Single = Pow(2, E)
-            Dim M2 As Single = Abs(X) / My
+            Dim Mocnina As Single = Pow(2, E)
+            Dim M2 As Single = Abs(X) / Mocnina
             Dim M3 = M2 * (Pow(2, 23))
 
             ' M3 lies in [2^23, 2^24), so the 24-bit string starts with the implicit 1, which

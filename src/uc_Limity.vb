@@ -2,7 +2,6 @@ Imports System.ComponentModel
 Public Class uc_Limity
     Public Event Zmena()
     Dim Násobek_jednotky As Single = 1
-    Dim Jednotka_lim As Form_S_Config.Str_Jednotka
     Public Property Jednotka_název As String
         Get
             Return l_jednotka_1.Text

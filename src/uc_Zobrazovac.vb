@@ -136,7 +136,7 @@ Public Class uc_Zobrazovač
     ''' <summary>
     ''' Cases follow the item order of ComboBox1. Index 0 is the hand-typed unit.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedValueChanged
+    Private Sub ComboBox1_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedValueChanged
         Select Case ComboBox1.SelectedIndex
             Case 0
                 j = "FFFFFFFF"
