@@ -271,8 +271,7 @@ Partial Public Class Form_S_Config
 
         ' Assigning the control's own value back runs the property setter again after the writes
         ' succeed.
-        Odpověď = Me.uc_Korekce_citlivosti.Nastavení
-        Me.uc_Korekce_citlivosti.Nastavení = Odpověď
+        Me.uc_Korekce_citlivosti.Nastavení = Me.uc_Korekce_citlivosti.Nastavení
     End Sub
 
 #End Region
@@ -341,8 +340,8 @@ Partial Public Class Form_S_Config
 #Region "Typové označení"
 
     Public Sub Konfig_Load_Typ()
-        Dim Verze_H As String = ""
-        Dim Verze_M As String = ""
+        Dim Registr As String = ""
+        Dim Typové_označení As String = ""
 
         Probíhá_čtení_konfigurace = True
 
@@ -351,18 +350,18 @@ Partial Public Class Form_S_Config
         tssl_Port.PerformStep()
         ' The registers are read from A3 down to A0 and appended in that order. Offset 0 of
         ' uc_Typ.Nastavení is therefore A3, which matches Konfig_Save_Typ.
-        Data_Debug(">**RA3", Verze_M)
+        Data_Debug(">**RA3", Typové_označení)
         tssl_Port.PerformStep()
-        Data_Debug(">**RA2", Verze_H)
-        Verze_M &= Verze_H
+        Data_Debug(">**RA2", Registr)
+        Typové_označení &= Registr
         tssl_Port.PerformStep()
-        Data_Debug(">**RA1", Verze_H)
-        Verze_M &= Verze_H
+        Data_Debug(">**RA1", Registr)
+        Typové_označení &= Registr
         tssl_Port.PerformStep()
-        Data_Debug(">**RA0", Verze_H)
-        Verze_M &= Verze_H
+        Data_Debug(">**RA0", Registr)
+        Typové_označení &= Registr
 
-        Me.uc_Typ.Nastavení = Verze_M
+        Me.uc_Typ.Nastavení = Typové_označení
 
         Probíhá_čtení_konfigurace = False
     End Sub

@@ -134,24 +134,23 @@ Public Class LanriZa
     End Function
 
     Public Shared Function ProcessData(ByVal Logger_String As String) As String
-        Dim Single_Value As Short
+        Dim Record_Index As Short
         Dim Hex_Value As String = ""
         Dim Num_String As String = ""
-        Dim Bin_B8 As String = ""
+        Dim Record_Type As String = ""
         Dim Temp_String As String = ""
-        Dim Method As String
         Dim Číslo As Single
         Dim Kodovane_System As Boolean = True
 
         ' The dump holds 8192 records of 9 characters each (8 hex digits plus one separator),
         ' giving 73728; any other length yields only the header text.
         If Logger_String.Length = 73728 Then
-            For Single_Value = 1 To 8192
-                Hex_Value = Logger_String.Substring((Single_Value - 1) * 9, 8)
-                Bin_B8 = Hex_Value.Substring(0, 2)
+            For Record_Index = 1 To 8192
+                Hex_Value = Logger_String.Substring((Record_Index - 1) * 9, 8)
+                Record_Type = Hex_Value.Substring(0, 2)
                 ' A number record is a 25-bit value in a 32-bit word, so its first byte is 00 for
                 ' a positive reading and 01 for a negative one.
-                Select Case Bin_B8
+                Select Case Record_Type
                     Case Is = "7C"
                         Hex_Value = ""
                     Case Is = "01", "00"
@@ -184,8 +183,7 @@ Public Class LanriZa
                 End If
             Next
         End If
-        Method = Form_S_Config.Firmware.Substring(0, 4)
-        Select Case Method
+        Select Case Form_S_Config.Firmware.Substring(0, 4)
             Case Is = "S 1.", "S 2.", "S 3.", "S 4.", "S 5.", "S 6."
                 Return (Temp_String & Num_String)
             Case Else
