@@ -135,11 +135,9 @@ Partial Public Class Form_S_Config
         Debug.Print("<- " & ReplyString)
     End Sub
     Sub COM_Data(ByVal SendString As String, ByRef ReplyString As String, ByVal Delay As Prodleva)
-        Dim dočasný_string As String
         If COM_Busy = False Then
             COM_Busy = True
             ReplyString = ""
-            dočasný_string = ""
 
             ' Exit Try only leaves this block. After a write failure the wait and the read still
             ' run.

@@ -554,8 +554,6 @@ Partial Public Class Form_S_Config
         Dim Limit As String = ""
         Dim Temp_Limit As String = ""
 
-        Dim Limit_Kalib_L As Single = 0
-
         Probíhá_čtení_konfigurace = True
 
         Select Case Model
